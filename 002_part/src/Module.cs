@@ -1,0 +1,1241 @@
+using System;
+using System.Runtime.InteropServices;
+using System.Security;
+
+partial class Module
+{
+	#region C runtime
+
+	[DllImport("msvcrt.dll", EntryPoint = "_strdup", CallingConvention = CallingConvention.Cdecl)]
+	[SuppressUnmanagedCodeSecurity]
+	public static extern unsafe sbyte* strdup(sbyte* str);
+
+	[DllImport("msvcrt.dll", CallingConvention = CallingConvention.Cdecl)]
+	[SuppressUnmanagedCodeSecurity]
+	public static extern int tolower(int c);
+
+	[DllImport("msvcrt.dll", CallingConvention = CallingConvention.Cdecl)]
+	[SuppressUnmanagedCodeSecurity]
+	public static extern unsafe uint strlen(sbyte* str);
+
+	[DllImport("msvcrt.dll", CallingConvention = CallingConvention.Cdecl)]
+	[SuppressUnmanagedCodeSecurity]
+	public static extern unsafe int atoi(sbyte* str);
+
+	[DllImport("msvcrt.dll", CallingConvention = CallingConvention.Cdecl)]
+	[SuppressUnmanagedCodeSecurity]
+	public static extern unsafe int strncmp(sbyte* str1, sbyte* str2, uint count);
+
+	[DllImport("msvcrt.dll", CallingConvention = CallingConvention.Cdecl)]
+	[SuppressUnmanagedCodeSecurity]
+	public static extern unsafe sbyte* strncpy(sbyte* dest, sbyte* src, uint count);
+
+	[DllImport("msvcrt.dll", CallingConvention = CallingConvention.Cdecl)]
+	[SuppressUnmanagedCodeSecurity]
+	public static extern unsafe sbyte* strcat(sbyte* dest, sbyte* src);
+
+	[DllImport("msvcrt.dll", CallingConvention = CallingConvention.Cdecl)]
+	[SuppressUnmanagedCodeSecurity]
+	public static extern unsafe int strcmp(sbyte* str1, sbyte* str2);
+
+	[DllImport("msvcrt.dll", CallingConvention = CallingConvention.Cdecl)]
+	[SuppressUnmanagedCodeSecurity]
+	public static extern void exit(int status);
+
+	[DllImport("msvcrt.dll", CallingConvention = CallingConvention.Cdecl)]
+	[SuppressUnmanagedCodeSecurity]
+	public static extern unsafe void free(void* ptr);
+
+	[DllImport("msvcrt.dll", CallingConvention = CallingConvention.Cdecl)]
+	[SuppressUnmanagedCodeSecurity]
+	public static extern unsafe void* memset(void* dest, int value, uint count);
+
+	[DllImport("msvcrt.dll", CallingConvention = CallingConvention.Cdecl)]
+	[SuppressUnmanagedCodeSecurity]
+	public static extern unsafe void perror(sbyte* message);
+
+	[DllImport("msvcrt.dll", CallingConvention = CallingConvention.Cdecl)]
+	[SuppressUnmanagedCodeSecurity]
+	public static extern unsafe void* malloc(uint size);
+
+	[DllImport("msvcrt.dll", CallingConvention = CallingConvention.Cdecl)]
+	[SuppressUnmanagedCodeSecurity]
+	public static extern unsafe int fclose(_iobuf* stream);
+
+	[DllImport("msvcrt.dll", CallingConvention = CallingConvention.Cdecl)]
+	[SuppressUnmanagedCodeSecurity]
+	public static extern unsafe uint fwrite(void* buffer, uint size, uint count, _iobuf* stream);
+
+	[DllImport("msvcrt.dll", CallingConvention = CallingConvention.Cdecl)]
+	[SuppressUnmanagedCodeSecurity]
+	public static extern unsafe _iobuf* fopen(sbyte* filename, sbyte* mode);
+
+	[DllImport("msvcrt.dll", CallingConvention = CallingConvention.Cdecl)]
+	[SuppressUnmanagedCodeSecurity]
+	public static extern unsafe void* memcpy(void* dest, void* src, uint count);
+
+	[DllImport("msvcrt.dll", EntryPoint = "_swab", CallingConvention = CallingConvention.Cdecl)]
+	[SuppressUnmanagedCodeSecurity]
+	public static extern unsafe void swab(sbyte* src, sbyte* dest, int n);
+
+	[DllImport("msvcrt.dll", CallingConvention = CallingConvention.Cdecl)]
+	[SuppressUnmanagedCodeSecurity]
+	public static extern unsafe int fputc(int c, _iobuf* stream);
+
+	[DllImport("msvcrt.dll", CallingConvention = CallingConvention.Cdecl)]
+	[SuppressUnmanagedCodeSecurity]
+	public static extern unsafe int ftell(_iobuf* stream);
+
+	[DllImport("msvcrt.dll", CallingConvention = CallingConvention.Cdecl)]
+	[SuppressUnmanagedCodeSecurity]
+	public static extern unsafe int fseek(_iobuf* stream, int offset, int origin);
+
+	[DllImport("msvcrt.dll", CallingConvention = CallingConvention.Cdecl)]
+	[SuppressUnmanagedCodeSecurity]
+	public static extern unsafe uint fread(void* buffer, uint size, uint count, _iobuf* stream);
+
+	#endregion
+
+	#region Convert Option
+
+	// file option parsing -------------------------------------------------------------
+
+	public static unsafe GTFConverter* initConverter(GTFConverter* a)
+	{
+		*(sbyte*)a = (sbyte)0;
+		*((sbyte*)a + 255) = (sbyte)0;                  // output file path
+		*(int*)((sbyte*)a + 262664) = (int)0;           // number of textures
+		*(int*)((sbyte*)a + 512) = (int)0;              // convert option
+		*(int*)((sbyte*)a + 262660) = (int)0;           // pitch size
+
+		return a;
+	}
+
+	// parse */*.dds command line -------------------------------------------------
+	public static unsafe GTFConverter* initConverter(GTFConverter* a,
+	                                                 int argc,
+	                                                 sbyte** argv)
+	{
+		*(sbyte*)a = (sbyte)0;
+		*((sbyte*)a + 255) = (sbyte)0;                  // output file path
+		*(int*)((sbyte*)a + 262664) = (int)0;           // number of textures
+		*(int*)((sbyte*)a + 512) = (int)0;              // convert option
+
+		if(kj(a, argc, argv) < 0)
+		{
+			// abort with invalid param
+			ks(a);
+			exit((int)0);
+		}
+
+		return a;
+	}
+	
+	public static int isDigit(sbyte a)
+	{
+		int value;
+		if(((((((a >= '0') && (a <= '9')) ? true : false) ? 1 : 0) != 0) ? true : false)||false)
+		{
+			value = (int)1;
+		}
+		else
+		{
+			value = (int)0;
+		}
+		return value;
+	}
+	
+	
+	// output file path sets here
+	public static unsafe void setOutputFilePath(GTFConverter* a,
+	                                            sbyte* path)
+	{
+		sbyte* p = path;
+		sbyte c;
+
+		sbyte* o = (sbyte*) (((sbyte*) a + 255) - (long)path);
+		do
+		{
+			c = *p;
+			*((sbyte*) o + (long) p) = c;
+			p++;
+		}
+		while(c!=0);
+
+	}
+	#endregion
+	
+	#region Convert Texture
+	public static unsafe uint power(GTFConverter* a, uint x, uint p)
+	{
+		uint ret;
+		uint n = (uint) 1;
+		if( (uint)0 < p )
+		{
+			uint i = p;
+			do {
+				n = n*x;
+				i = i-1;
+			} while( i > (uint)0);
+		}
+		
+		ret = n;
+		return ret;
+	}
+
+	public static unsafe void convert(GTFConverter* a)
+	{
+		if(kp(a) < 0)
+		{
+			// abort with error
+			ks(a);
+			return;
+		}
+
+		// custom pitch size
+		if(((uint)(*(int*)((sbyte*)a + 512)) | (uint)128) != (uint)0)
+		{
+			uint pitch_size = (uint)(*(int*)((sbyte*)a + 262660));
+			if(pitch_size > (uint)0)
+			{
+				dds2gtf_set_pitch_size(pitch_size);
+			}
+		}
+
+		dds2gtf_output_to_file((sbyte**)((sbyte*)a + 516 /* ddsFilePtr */),
+		                       *(int*)((sbyte*)a + 262664) /* numberOfTextures */,
+		                       (sbyte*) a + 255 /* output file path */,
+		                       (uint)(*(int*)((sbyte*)a + 512)) /* convert option */);
+		
+
+	}
+
+	public static uint alignSize(uint x, uint pad)
+	{
+		uint result;
+		result = ((((x + pad) - 1) / pad) * pad);
+		return result;
+	}
+
+	public static unsafe uint convert2DTexture(byte* dst,
+	                                           CellUtilDDSTexture* dds,
+	                                           uint dummy_components)
+	{
+		uint outputSize = 0;
+		int mip_index;
+		byte* dstPtr;
+		uint width = (uint)(*(int*)((byte*)dds + 16));
+		
+		uint faces;			
+		for(faces = 0; faces < (uint)(*(int*)((byte*)dds + 32)); faces++)
+		{				
+			uint height = (uint)(*(int*)((byte*)dds + 20));
+			uint width2  = (uint)(*(int*)((byte*)dds + 16));
+			// mip maps
+			for (mip_index = 0 ; (uint)mip_index < (uint)(*(int*)((byte*)dds + 28)); mip_index++)
+			{
+				dstPtr = (byte*)(*(int*)((byte*)dds + 36 + (int) (faces*64) + (int) (mip_index*4)));
+				outputSize += kv(dds, dstPtr, width2, height, (uint)1, width, dst, outputSize, dummy_components, 1);
+				if(width2 != (uint)1)
+				{
+					width2 = width2/2;
+				}
+				if(height != (uint)1)
+				{
+					height = height/2;
+				}
+			}
+
+			if ((g_FlagPack == 0)&&
+					((g_FlagSwizzle != 0 && isSwizzlable( dds )!= (int)0) || (isS3TC( dds ) != (int)0)))
+			{
+				// padding the size to 128
+				outputSize = alignSize(outputSize, (uint)128);
+			}
+			
+		}
+		return outputSize;
+	}
+	
+	public static unsafe uint convertTexture(byte* dst,
+	                                         CellUtilDDSTexture* dds,
+	                                         uint dummy_components)
+	{
+		uint ret;
+		if((uint)(*(int*)((byte*)dds + 24)) > (uint)0)
+		{
+			ret = kx(dst, dds, dummy_components);
+		}
+		else
+		{
+			ret = convert2DTexture(dst, dds, dummy_components);
+		}
+		return ret;
+	}
+	#endregion
+	
+	#region Program Options
+
+	public static void setConvertOption(uint option)
+	{
+		if((option & (uint)1) != (uint)0)
+		{
+			g_FlagSwizzle = 1;
+		}
+		else
+		{
+			g_FlagSwizzle = 0;
+		}
+
+		if ((option & (uint)32) != (uint)0)
+		{
+			g_FlagPack = 1;
+		}
+		else
+		{
+			g_FlagPack = 0;
+		}
+
+		if ((option & (uint)16) != (uint)0)
+		{
+			g_FlagUnnormalize = 1;
+		}
+		else
+		{
+			g_FlagUnnormalize = 0;
+		}
+
+		if ((option & (uint)4) != (uint)0)
+		{
+			g_VerboseMode = 1;
+		}
+		else
+		{
+			g_VerboseMode = 0;
+		}
+
+		if ((option & (uint)64) != (uint)0)
+		{
+			g_DetailedVerboseMode = 1;
+		}
+		else
+		{
+			g_DetailedVerboseMode = 0;
+		}
+
+		if ((option & (uint)2) != (uint)0)
+		{
+			g_ErrorReport = 1;
+		}
+		else
+		{
+			g_ErrorReport = 0;
+		}
+
+		if ((option & (uint)256) != (uint)0)
+		{
+			g_FlagForcePitch64 = 1;
+		}
+		else
+		{
+			g_FlagForcePitch64 = 0;
+		}
+
+
+		if ((option & (uint)128) != (uint)0)
+		{
+			g_FlagAlignPitch = 1;
+		}
+		else
+		{
+			g_FlagAlignPitch = 0;
+
+			// reset pitch size
+			g_AlignPitchSize = 0;
+		}
+
+		if ((option & (uint)8) != (uint)0)
+		{
+			g_DebugDump = 1;
+		}
+		else
+		{
+			g_DebugDump = 0;
+		}
+	}
+
+
+	// dds2gtf_set_pitch_size(uint pitch_size)
+	// the convert option passed to dds2gtf_output_to_file must
+	// include the align pitch flag (1 << 7)
+	public static void dds2gtf_set_pitch_size(uint pitch_size)
+	{
+		g_AlignPitchSize = pitch_size;
+		g_OriginalAlignPitchSize = pitch_size;
+	}
+
+	#endregion
+	
+	public static uint roundUp(uint x, uint pad)
+	{
+		uint result;
+		result = ((((x + pad) - 1) / pad) * pad);
+		return result;
+	}
+	
+	public static int isPowOf2(uint x)
+	{
+		bool b = ((x & (x - 1)) == (uint)0);
+		return b ? 1 : 0;
+	}
+	
+	public unsafe static void swap(uint* x)
+	{
+		*x = (*x <<16 | *x >>16);
+	}
+	
+	#region header
+	public unsafe static void swapEndianHeader( CellGtfFileHeader *gtf_header )
+
+	{
+		swab( (sbyte*)((sbyte *) gtf_header + 0), (sbyte*) ((sbyte*) gtf_header + 0), 4 );
+
+		swap( (uint*)((sbyte*) gtf_header + 0) );
+		swab( (sbyte*)((sbyte *) gtf_header + 4), (sbyte*) ((sbyte*) gtf_header + 4), 4 );
+
+		swap( (uint*)((sbyte*) gtf_header + 4) );
+
+		swab( (sbyte*)((sbyte *) gtf_header + 8), (sbyte*) ((sbyte*) gtf_header + 8), 4 );
+
+		swap( (uint*)((sbyte*) gtf_header + 8) );
+
+	}		
+	
+	public unsafe static void swapEndianAttribute( CellGtfTextureAttribute *gtf_attrib )
+	{
+		swab( (sbyte*)gtf_attrib, (sbyte*) gtf_attrib, 4 );
+
+		swap( (uint*) gtf_attrib);
+
+		swab( (sbyte*)( (sbyte*) gtf_attrib + 4 ), (sbyte*) ( (sbyte*) gtf_attrib + 4 ), 4 );
+
+		swap( (uint*) ( (sbyte*) gtf_attrib + 4 ) );
+
+		swab( (sbyte*)( (sbyte*) gtf_attrib + 8 ), (sbyte*) ( (sbyte*) gtf_attrib + 8 ), 4 );
+
+		swap( (uint*) ( (sbyte*) gtf_attrib + 8 ) );
+		swab( (sbyte*)( (sbyte*) gtf_attrib + 12 ), (sbyte*) ( (sbyte*) gtf_attrib + 12 ), 1 );
+
+		swab( (sbyte*)( (sbyte*) gtf_attrib + 13 ), (sbyte*) ( (sbyte*) gtf_attrib + 13 ), 1 );
+		swab( (sbyte*)( (sbyte*) gtf_attrib + 14 ), (sbyte*) ( (sbyte*) gtf_attrib + 14 ), 1 );
+		swab( (sbyte*)( (sbyte*) gtf_attrib + 15 ), (sbyte*) ( (sbyte*) gtf_attrib + 15 ), 1 );
+
+		swab( (sbyte*)( (sbyte*) gtf_attrib + 16 ), (sbyte*) ( (sbyte*) gtf_attrib + 16 ), 4 );
+
+		swap( (uint*) ( (sbyte*) gtf_attrib + 16 ) );
+		swab( (sbyte*)( (sbyte*) gtf_attrib + 20 ), (sbyte*) ( (sbyte*) gtf_attrib + 20 ), 2 );
+
+		swab( (sbyte*)( (sbyte*) gtf_attrib + 22 ), (sbyte*) ( (sbyte*) gtf_attrib + 22 ), 2 );
+
+		swab( (sbyte*)( (sbyte*) gtf_attrib + 24 ), (sbyte*) ( (sbyte*) gtf_attrib + 24 ), 2 );
+
+		swab( (sbyte*)( (sbyte*) gtf_attrib + 28 ), (sbyte*) ( (sbyte*) gtf_attrib + 28 ), 4 );
+
+		swap( (uint*) ( (sbyte*) gtf_attrib + 28 ) );
+		swab( (sbyte*)( (sbyte*) gtf_attrib + 26 ), (sbyte*) ( (sbyte*) gtf_attrib + 26 ), 1 );
+		swab( (sbyte*)( (sbyte*) gtf_attrib + 32 ), (sbyte*) ( (sbyte*) gtf_attrib + 32 ), 4 );
+
+		swap( (uint*) ( (sbyte*) gtf_attrib + 32 ) );
+
+	}
+	
+	public unsafe static void headerAttribEndianSwap( CellGtfFileHeader *gtf_header, CellGtfTextureAttribute *gtf_attrib )
+	{
+		int i;
+		int fileCount = *(int*)((sbyte*)gtf_header + 8);
+	
+		/* Endian Swap GTF header. */
+		swapEndianHeader( ( CellGtfFileHeader * )gtf_header );
+		
+
+		/* Endian Swap GTF Texture Attributes.  */
+		for ( i = 0; i < fileCount; i++ )
+		{
+			swapEndianAttribute( ( CellGtfTextureAttribute * )( (sbyte *)gtf_attrib + i*0x24 ) );
+		}
+	}		
+	#endregion
+	
+	public static uint clz(uint x)
+	{
+		uint c;
+		uint val;
+		uint ret;
+		c = (uint) 32;
+		val = x >> 16;
+		if(val != (uint)0)
+		{
+			c = c - (uint)16;
+			x = val;
+		}
+		val = x >> 8;
+		if(val != (uint)0)
+		{
+			c = c - (uint)8;
+			x = val;
+		}
+		val = x >> 4;
+		if(val != (uint)0)
+		{
+			c = c - (uint)4;
+			x = val;
+		}
+		val = x >> 2;
+		if(val != (uint)0)
+		{
+			c = c - (uint)2;
+			x = val;
+		}
+		val = x >> 1;
+		if(val != (uint) 0)
+		{
+			ret = c - (uint)2;
+		}
+		else
+		{
+			ret = c - x;
+		}
+		
+		return ret;
+	}
+	
+	public static uint log2(uint x)
+	{
+		uint ret;
+		ret = ((uint)31 - clz(x));
+		return ret;
+	}
+	
+	public unsafe static int isS3TC(CellUtilDDSTexture* dds)
+	{
+		// DXT1 = 0x83f1,
+		// DXT3 = 0x83f2,
+		// DXT5 = 0x83f3
+		uint fmt = (uint)(*(int*)((byte*)dds + 8));
+		int ret;
+		switch(fmt)
+		{
+			case (uint)0x83f1:
+				ret = (int)1;
+				break;
+			
+			case (uint)0x83f2:
+				ret = (int)3;
+				break;				
+
+			case (uint)0x83f3:
+				ret = (int)5;
+				break;
+			
+			default:
+				ret = (int)0;
+				break;
+		}
+		return ret;
+	}
+	public unsafe static int isDimensionPowerOf2(CellUtilDDSTexture* dds)
+	{
+		int ret;
+		if(((isPowOf2( (uint)(*(int*)((byte*)dds + 16))) != (int)0) && 
+		    (isPowOf2( (uint)(*(int*)((byte*)dds + 20))) != (int)0) ? true : false) 
+		    ||false)
+		{
+			ret = (int)1;
+		}
+		else
+		{
+			ret = (int)0;
+		}
+		
+		return ret;
+	}
+	
+	public unsafe static int isDepthPowerOf2(CellUtilDDSTexture* dds)
+	{
+		int ret;
+		if(isPowOf2( (uint)(*(int*)((byte*)dds + 24))) != (int)0)
+		{
+			ret = (int)1;
+		}
+		else
+		{
+			ret = (int)0;
+		}
+
+		return ret;
+	}
+	
+	public unsafe static int isSwizzlable(CellUtilDDSTexture* dds)
+	{
+		int result;
+		if (isS3TC(dds) != 0)
+		{
+			result = 0;
+		}
+		else if (isDimensionPowerOf2(dds) == 0)
+		{
+			result = 0;
+		}
+		else if (isDepthPowerOf2(dds) == 0)
+		{
+			result = 0;
+		}
+		else
+		{
+			uint fmt = (uint)(*(int*)((byte*)dds + 8));
+			switch (fmt)
+			{
+			case 113:
+			case 116:
+			case 0xC0FFEE:
+			case 0xC0FFEF:
+			case 0xC0FFF3:
+			case 0xC0FFF4:
+			case 0xC0FFF5:
+			case 0xC0FFF7:
+			case 0xC0FFF8:
+			case 0xC0FFFA:
+			case 0xC0FFFB:
+			case 0xC0FFFC:
+			case 0xC0FFFD:
+				result = 1;
+				break;
+			
+			default:
+				result = 0;
+				break;
+			}
+		}
+		
+		return result;
+	}
+			
+	public static int isFloatTexture(uint format)
+	{
+		uint fmt = format;
+		int ret;
+		if((fmt >= (uint)111) &&
+		   ((fmt <= (uint)114) || (fmt == (uint)116)))
+		{
+			ret = (int)1;
+		}
+		else
+		{
+			ret = (int)0;
+		}
+		return ret;
+	}
+	
+	public unsafe static uint getGTFOutputFilesize(CellUtilDDSTexture* dds,
+	                                               uint dummy_component)
+	{
+		uint outputSize = (uint)0;
+		uint muliple_of_128;
+		uint ret;
+		
+		uint width = (uint)(*(int*)((byte*)dds + 16));
+		uint depth;
+		uint height;
+		uint width2;
+		
+		int isS3tcTexture;
+		uint ii;
+		// volume texture
+		if((uint)(*(int*)((byte*)dds + 24)) > (uint)0)
+		{
+			depth = (uint)(*(int*)((byte*)dds + 24));
+			width2 = (uint)(*(int*)((byte*)dds + 16));
+			height = (uint)(*(int*)((byte*)dds + 20));
+			
+			uint index;
+			for(index = 0; index < (uint)(*(int*)((byte*)dds + 28)); index++)
+			{
+				isS3tcTexture = isS3TC( dds );
+		
+				for(ii = 0; ii < depth; ii++)
+				{
+					// volume
+					if(isS3tcTexture > 0)
+					{
+						if(isDimensionPowerOf2( dds ) != 0)
+						{
+							outputSize += (uint) getImageSize( width2, height, dummy_component, (uint)(*(int*)((byte*)dds + 8)));
+							
+							outputSize = roundUp( outputSize, (uint)1 );
+						}
+						else
+						{
+							outputSize += (uint) getImageSize( roundUp( width, 4 ), roundUp( height, 4 ), dummy_component, (uint)(*(int*)((byte*)dds + 8)));
+						}					
+					}
+					else
+					{
+						if((g_FlagSwizzle != 0)&&
+						    (isSwizzlable( dds ) != 0))
+						{
+							outputSize += (uint) getImageSize( width2, height, dummy_component, (uint)(*(int*)((byte*)dds + 8)));
+
+							outputSize = roundUp( outputSize, (uint)1 );
+						}
+						else
+						{
+							outputSize += (uint) getImageSize( width, height, dummy_component, (uint)(*(int*)((byte*)dds + 8)));
+
+							outputSize = roundUp( outputSize, (uint)1 );
+						}
+					}
+				} // creating volume
+				
+				if((isS3TC( dds ) != 0)&&
+				    (isDimensionPowerOf2( dds ) == (int)0))
+				{
+					int n;
+
+					if(isS3tcTexture != 1)
+					{
+						n = (int)16;
+					}
+					else
+					{
+						n = (int)8;
+					}
+					
+					muliple_of_128 = ((roundUp( width, 4 ) + 3) / 4) * (uint)n;
+					outputSize = roundUp( outputSize, muliple_of_128 );
+				}
+				else if((g_FlagSwizzle != 0) &&
+						  (isSwizzlable( dds ) != 0))
+				{
+					outputSize = roundUp( outputSize, (uint)1 );
+				}
+				else
+				{
+					outputSize = roundUp( outputSize, (uint)1 );
+				}
+
+				// proceed to next MIP map level.
+				// Because of half-float, mipmap can't have float caluation
+				//  width_of_mip *0.5f might result as 63.999 etc in this case, using uint is best
+				if(width2 != (uint)1)
+				{
+					width2  = width2 /(uint)2;
+				}
+				if(height!= (uint)1)
+				{
+					height = height/(uint)2;
+				}
+				if(depth != (uint)1)
+				{
+					depth = depth/(uint)2;
+				}
+			} // creating all mipmaps
+			ret = outputSize;
+
+		} // end of volume texture processing
+		else
+		{
+			// Cube Map textures.
+			// 1 MIP of a face.
+			// each face is logically separate textures.
+			uint i;
+			
+			uint face;
+			
+			// for all faces
+			for(face = 0; face < (uint)(*(int*)((byte*)dds + 32)); face++)
+			{
+				width2 = (uint)(*(int*)((byte*)dds + 16));
+				height = (uint)(*(int*)((byte*)dds + 20));
+		
+				if(face > (uint)0)
+				{
+					if(((g_FlagSwizzle != 0) && (isSwizzlable(dds) != 0 ) || 
+					     (isS3TC( dds )!= 0)))
+					{
+						outputSize = roundUp( outputSize, (uint)128 );
+					}
+				}
+			
+		
+				// 1 face, creating mip maps
+				for(i = 0; i < (uint)(*(int*)((byte*)dds + 28)); i++)
+				{
+					isS3tcTexture = isS3TC(dds);
+					if(isS3tcTexture>0)
+					{
+						if(isDimensionPowerOf2(dds) != 0)
+						{
+							outputSize += (uint) getImageSize(width2, height, dummy_component, (uint)(*(int*)((byte*)dds + 8)));
+						}
+						else 
+						{
+							if(g_FlagAlignPitch != 0)
+							{
+								//we need pitch for one row, not width
+								outputSize += g_AlignPitchSize * (roundUp(height, 4) + 3) / 4;
+							}
+							else
+							{
+								outputSize += (uint) getImageSize(roundUp(width,4),roundUp(height,4), dummy_component, (uint)(*(int*)((byte*)dds + 8)));
+							}
+						}
+					}
+					else
+					{
+						if((g_FlagSwizzle != 0)&&
+						    (isSwizzlable( dds ) != 0))
+						{
+							outputSize += (uint) getImageSize( width2, height, dummy_component, (uint)(*(int*)((byte*)dds + 8)) );
+						}
+						else
+						{
+							if(g_FlagAlignPitch != 0)
+							{
+								// we need pitch instead of width
+								// use that
+								outputSize += (uint)g_AlignPitchSize*height;
+							}
+							else
+							{
+								outputSize += (uint) getImageSize( width, height, dummy_component, (uint)(*(int*)((byte*)dds + 8)) );	
+							}
+						}
+					}
+					
+					if(width2 != (uint)1)
+					{
+						width2 = width2/(uint)2;
+					}
+					if(height != (uint)1)
+					{
+						height = height/(uint)2;
+					}
+				} // MIP level
+				
+			}// faces
+			ret = outputSize;
+		} // this path == 1 face for cube map
+		
+		return ret;
+	}
+	
+	public unsafe static byte getGcmTextureFormat(CellUtilDDSTexture* dds,
+	                                              byte swizzle,
+	                                              byte unnormalize)
+	{
+		byte gcmFormat = getGcmFormat((uint)(*(int*)((byte*)dds + 8)));
+		byte ret;
+		if(isS3TC( dds ) != 0)
+		{
+			if(isDimensionPowerOf2( dds ) != 0)
+			{
+				ret = gcmFormat;
+			}
+			else
+			{
+				// linear DXT
+				ret = (byte)(gcmFormat | 0x20);
+			}
+		}
+		else
+		{
+			if((swizzle != 0)&&
+			    (isSwizzlable( dds ) != 0))
+			{
+				ret = gcmFormat;
+			}
+			else
+			{
+				ret = (byte)(gcmFormat | 0x20);
+			}
+		}
+
+		if(unnormalize != 0)
+		{
+			ret = (byte)(ret | 0x40);
+		}
+		byte gcm = ret;
+		return gcm;
+	}
+
+	public unsafe static int testPitch(CellUtilDDSTexture* dds)
+	{
+		int width, height;
+		int srcPitch = 0;
+		uint p;
+		
+		int tgtPitch = (int)g_AlignPitchSize;
+
+		height = 0;
+		width = 0;
+		if(*(int*)((byte*)dds + 12) == (int)3 )
+		{
+			height = 4;
+		}
+		else
+		{
+			height = *(int*)((byte*)dds + 12);
+		}
+		width = isS3TC( dds );
+		if(width > 0)
+		{
+			int w;
+			if(width != 1)
+			{
+				w = (int)16;
+			}
+			else
+			{
+				w = (int)8;
+			}
+			p = (uint)w;
+			srcPitch = (int) ((uint)(*(int*)((byte*)dds + 16) + 3 )/(uint)4 * p);
+		}
+		else
+		{
+			srcPitch = *(int*)((byte*)dds + 16) * height;
+		}
+		
+		int ret = (int)((uint) srcPitch - (uint)tgtPitch);
+		return ret;
+	}
+	
+	public unsafe static void setupFileHeader( CellGtfFileHeader *header, uint Version, uint Size, uint numAttribute)
+	{
+	    if ( g_FlagPack != 0 )
+	    {
+			// 'PACK'
+	        *(int*) header = (int)1346454347;
+		}
+	    else
+	    {
+	        *(int*) header  = (int) Version;
+	    }
+
+	    *(int*)((byte*)header + 4) = (int) Size;
+	    *(int*)((byte*)header + 8) = (int) numAttribute;
+	}
+	
+	public unsafe static void setupTextureHeader(CellGtfTextureAttribute* gtf_attrib,
+	                                             CellUtilDDSTexture* dds,
+	                                             uint index,
+	                                             uint OffsetToTex,
+	                                             uint textureSize,
+	                                             byte swizzle,
+	                                             byte unnormalize)
+	{
+
+		*((int*) gtf_attrib) = (int) index;
+		
+		// This must be aligned to 128byte from begining of the file. 
+		*(int*)((byte*)gtf_attrib + 4) = (int) OffsetToTex;
+		
+		*(int*)((byte*)gtf_attrib + 8) = (int) textureSize;
+
+		// gcm format(GCM_TEXTURE_LN or _SZ | etc)
+		*((byte*) gtf_attrib + 12) = getGcmTextureFormat(dds, swizzle, unnormalize);
+		
+		// MipCount
+		*((sbyte*) gtf_attrib + 13) = (sbyte) (*(int*)((byte*)dds + 28));
+		
+		// texture dimension
+		sbyte ff;
+		if((uint)(*(int*)((byte*)dds + 24)) <= (uint)0)
+		{
+			ff = (sbyte)2;
+		}
+		else
+		{
+			ff = (sbyte)3;
+		}
+		*((sbyte*) gtf_attrib + 14) = (sbyte) ff;
+
+		// cube map
+		if ( *(int*)((byte*)dds + 32) == 6 )
+		{
+			*((bool*) gtf_attrib + 15) = true;
+		}
+		else
+		{
+			*((bool*) gtf_attrib + 15) = false;
+		}
+	
+		uint remap = (uint) getRemap( dds );
+		*(int*)((byte*)gtf_attrib + 16) = (int) remap;
+	
+		*(short*)((byte*)gtf_attrib + 20) = (short)(*(int*)((byte*)dds + 16));
+		*(short*)((byte*)gtf_attrib + 22) = (short)(*(int*)((byte*)dds + 20));
+		uint ff2;
+		if((uint)(*(int*)((byte*)dds + 24)) > (uint)0)
+		{
+			ff2 = (uint)(*(int*)((byte*)dds + 24));
+		}
+		else
+		{
+			ff2 = (uint)1;
+		}
+		*(short*)((byte*)gtf_attrib + 24) = (short)ff2;
+	
+		*(int*)((byte*)gtf_attrib + 28) = (int) getPitch((byte)(*((byte*) gtf_attrib + 12) & 0x20), dds);
+		
+		*((sbyte*) gtf_attrib + 26) = (sbyte)0;
+		*((sbyte*) gtf_attrib + 27) = (sbyte)0;
+		*(int*)((byte*)gtf_attrib + 32) = (int)0;
+	}
+	
+	public static uint getTotalHeaderSize(int fileCount)
+	{
+		uint totalHeaderSize = (uint)0;
+
+		totalHeaderSize += (uint)12;
+		totalHeaderSize += (uint)(fileCount * 36);
+		
+		if(g_FlagPack == 0)
+		{
+			totalHeaderSize = roundUp( totalHeaderSize, (uint)128 ); 
+		}
+
+		uint ret = totalHeaderSize;
+		return ret;
+	}
+	
+	public static uint getOffsetToTex(int fileCount, uint output_texturesize)
+	{
+		uint OffsetToTex = (uint)0;
+		
+		OffsetToTex = getTotalHeaderSize(fileCount);
+		
+		OffsetToTex = OffsetToTex + output_texturesize;
+		uint ret = OffsetToTex;
+		return ret;
+	}
+
+	public unsafe static byte* alignPointer(byte* x, uint pad)
+	{
+		byte* result;
+		result = (byte*)((((ulong)x + (ulong)pad - 1) / (ulong)pad) * (ulong)pad); 
+		return result;
+	}
+
+	public static int getImageSizePacked(uint w, uint h, uint components, uint format)
+	{
+		int imageSize = 0;
+		uint fmt = format;
+		if(fmt == (uint)0x83f1)
+		{
+			imageSize = (int)(((w + 3)/4) * ((h + 3)/4))*8;
+		}
+		else if((fmt > (uint)0x83f1)&&(fmt <= (uint)0x83f3))
+		{
+			imageSize = (int)(((w + 3)/4) * ((h + 3)/4))*16;
+		}
+		else
+		{
+			imageSize = (int)(w * h * components);
+		}
+		int ret = imageSize;
+		return ret;
+	}
+	
+	public static int getImageSize(uint w, uint h, uint components, uint format)
+	{
+		int imageSize = 0;
+		uint fmt = format;
+		if(fmt == (uint)0x83f1)
+		{
+			imageSize = (int)(((w+3)/4)*((h+3)/4))*8;
+		}
+		else if((fmt > (uint)0x83f1)&&(fmt <= (uint)0x83f3))
+		{
+			imageSize = (int)(((w+3)/4)*((h+3)/4))*16;
+		}
+		else
+		{
+			imageSize = (int)(w*h * components);
+		}
+		int ret = imageSize;
+		return ret;
+	}
+	
+	public static int cellUtilTextureMemorySize(uint width,
+	                                            uint height,
+	                                            uint depth,
+	                                            uint format,
+	                                            uint isCubemap)
+	{
+		int sizeInBytes = (int)0;
+		return sizeInBytes;
+	}
+
+	#region swizzle
+	public static uint _log2(uint n)
+	{
+		uint num = 1;
+		while(( n >> (int)num) > (uint)0)
+		{
+			num = num + (uint) 1;
+		}
+		return num - (uint) 1;
+	}
+	
+	public static uint swizzleIndex(uint u,
+	                                uint v,
+	                                uint p,
+	                                uint log2width,
+	                                uint log2height,
+	                                uint log2depth)
+	{
+		uint i = (uint) 0;
+		uint r = (uint) 0;
+		
+		// do swizzle
+		while(((log2width + log2height + log2depth) != (uint)0))
+		{
+			if(log2width != (uint)0)
+			{
+				log2width = log2width - (uint)1;
+				r = r | (((u & (uint)1) << (int)i));
+				u =  u >> 1;
+				i = i + (uint)1;
+			}
+			if(log2height != (uint)0)
+			{
+				log2height = log2height - (uint)1;
+				r = r | (((v & (uint)1)<<(int)i));
+				v = v >> 1;
+				i = i + (uint)1;
+			}
+			if(log2depth != (uint)0)
+			{
+				log2depth = log2depth - (uint)1;
+				r = r | ((p &(uint)1)<<(int)i);
+				p = p >>1;
+				i = i + (uint)1;
+			}
+		}
+		uint ret = r;
+		return ret;
+	}
+
+
+	public static unsafe void convertLinearToSwizzle(byte* dst_tex,
+	                                                 byte* src_tex, 
+	                                                 uint width, 
+	                                                 uint height, 
+	                                                 uint depth, 
+	                                                 uint bytesPerPixel)
+	{
+		uint i;
+		uint src_offset = 0;
+		uint x;
+		uint v;
+		uint dst_offset;
+		uint z;
+		
+		uint log2width;
+		uint log2height;
+		uint log2depth;
+
+		log2width  = _log2(width);
+		log2height = _log2(height);
+		log2depth  = _log2(depth);
+
+		src_offset      = 0;
+		
+		uint log2bpp;		// bitshift value for multiplying bytesPerPixel value.
+		if(bytesPerPixel == (uint)3)
+		{
+
+			log2bpp = (uint)2;
+		}
+		else
+		{
+			log2bpp = _log2(bytesPerPixel);
+		}
+
+		for(z = 0; z < depth; z++)
+		{
+			for(v = 0; v < height; v++)
+			{
+				for(x = 0; x < width; x++)
+				{
+					uint c;
+					if(log2bpp >= (uint)3)
+					{
+						c = swizzleIndex(v, x, z, log2height, log2width, log2depth) << (int) log2bpp;
+					}
+					else
+					{
+						c = swizzleIndex(x, v, z, log2width, log2height, log2depth) << (int) log2bpp;
+					}
+					dst_offset = c;
+					src_offset = ((((z * width) * height) + ((v * width) + x))) <<(int) log2bpp;
+	
+					byte* s = src_tex + src_offset;
+					byte* t = dst_tex + dst_offset;
+					uint j;
+	
+					j = (uint)1 << (int)log2bpp;
+					for (i = 0 ; i < j ; i++)
+					{
+						*((sbyte*) t + (int) i) = *((sbyte*) s + (int) i);
+					}
+				}// x
+			}//y
+		}// z
+	}
+	#endregion
+	public unsafe static uint getRemap(CellUtilDDSTexture* dds)
+	{
+		uint remap = lm( (CellUtilDDSPixelFormat*)((byte*) dds + 420));
+		return remap;
+	}
+	#region helper
+	public static int countBit(uint bits)
+	{
+		int index;
+		int count = 0;
+
+		for(index = 0; index < (int)32; index++)
+		{
+			if(((uint)(bits >> index) & (uint)1) != (uint)0)
+			{
+				count = count + 1;
+			}
+		}
+		
+		int ret = count;
+		return ret;
+	}
+
+	
+	public static uint toPowOf2(uint x)
+	{
+		uint pow2;
+		if((x & (x - 1)) == (uint)0)
+		{
+			pow2 = x;
+		}
+		else
+		{
+			int log2x = 0;
+			while((x >> log2x) != (uint)0)
+			{
+				log2x = log2x + 1;
+			}
+			pow2 = (uint)1 << (int) log2x;
+		}
+		return pow2;
+	}
+	#endregion
+}
