@@ -29,7 +29,7 @@ Partial Public Class Form1
     ''' Anim_1.jpg, compiles the .p3t and copies it to the path in TextBox5. Any exception skips all
     ''' remaining steps and only shows its message.
     ''' </summary>
-    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click
         EmptyTemp()
         Try
             ProgressBar5.Value = 5
@@ -352,28 +352,47 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button21.Click
         Theme_Details.Show()
     End Sub
 
-    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
         Theme_Details.Show()
     End Sub
 
-    Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button24.Click
         Theme_Details.Show()
     End Sub
 
-    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
         Theme_Details.Show()
     End Sub
 
-    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
         Theme_Details.Show()
     End Sub
 
-    Private Sub Label42_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label42_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label42.Click
         MsgBox("Creeated by Calrenia0")
     End Sub
+
+    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
+        If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            TextBox5.Text = SaveFileDialog1.FileName
+        End If
+    End Sub
+
+    ' Deletes every file left in the program folder's Temp.
+    Private Sub EmptyTemp()
+        Dim tempfile As String
+        For Each tempfile In Directory.GetFiles(My.Application.Info.DirectoryPath & "\Temp")
+            File.Delete(tempfile)
+        Next
+    End Sub
+
+    ' The file name after the last separator; Mono lists paths with both "\" and "/".
+    Private Function NameFromFullPath(ByVal fullpath As String) As String
+        Return fullpath.Substring(fullpath.LastIndexOfAny(New Char() {"\"c, "/"c}) + 1)
+    End Function
 
 End Class
