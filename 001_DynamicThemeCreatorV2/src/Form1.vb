@@ -35,9 +35,10 @@ Partial Public Class Form1
             ProgressBar5.Value = 5
             Dim originalfiles(11) As String
             originalfiles = Directory.GetFiles(My.Application.Info.DirectoryPath & "\DDS Files\Angel Senki")
+            Array.Sort(originalfiles)
             Dim i As Integer
             ' Each index must name the same image on every run: these size checks and the splice
-            ' offsets below both follow the folder's listing order. With fewer than 12 files an
+            ' offsets below both follow the sorted listing. With fewer than 12 files an
             ' IndexOutOfRangeException aborts the build; extra files are ignored.
             If FileLen(originalfiles(0)) <> 13856 Then
                 Throw New Exception("Invalid File Size" & vbNewLine & originalfiles(0))
@@ -81,8 +82,8 @@ Partial Public Class Form1
             Next
 
             ProgressBar5.Value = 15
-            ' This is the same folder as "\Temp", since Windows file names are case-insensitive.
-            originalfiles = Directory.GetFiles(My.Application.Info.DirectoryPath & "\temp")
+            originalfiles = Directory.GetFiles(My.Application.Info.DirectoryPath & "\Temp")
+            Array.Sort(originalfiles)
             Dim j As Integer
             For j = 0 To 11
                 ' Wait is True, so each conversion exits before the next starts and before its
@@ -101,7 +102,8 @@ Partial Public Class Form1
             Dim tempfiles(11) As String
             ' tempfiles(n) must come from the same image as originalfiles(n); the splice below
             ' relies on that pairing.
-            tempfiles = Directory.GetFiles(My.Application.Info.DirectoryPath & "\temp")
+            tempfiles = Directory.GetFiles(My.Application.Info.DirectoryPath & "\Temp")
+            Array.Sort(tempfiles)
             ' 3369568 bytes (indices 0 to 3369567). The template must be at least this long or
             ' ReadByte throws EndOfStreamException. Any longer tail is dropped.
             Dim datatowrite(3369567) As Byte
