@@ -83,12 +83,24 @@ public class Dds2gtfTests : IDisposable
 	}
 
 	[Fact]
-	public void NonSquareDxt5IsLinearAtTheBasePitchAndPaddedTo128()
+	public void Dxt5KeepsItsBlocksAndIsPaddedTo128()
 	{
-		// 12x8 (3x2 blocks) then 6x4 (2x1 blocks): 96 + 32 bytes
-		string dds = WriteDds("dxt5.dds", 12, 8, 2, "DXT5", 128);
+		// power of 2, 8x4 (2x1 blocks) then 4x2 and 2x1 (1 block each): 64 bytes, mipmaps packed
+		string dds = WriteDds("pow2.dds", 8, 4, 3, "DXT5", 64);
 		Run(dds);
 		byte[] gtf = File.ReadAllBytes(Path.ChangeExtension(dds, ".gtf"));
+
+		Assert.Equal(256, gtf.Length);
+		Assert.Equal(128u, BE32(gtf, 4));
+		Assert.Equal(64u, BE32(gtf, 20));
+		Assert.Equal(0x88, gtf[24]);                      // DXT5
+		Assert.Equal(0u, BE32(gtf, 40));
+		Assert.Equal(Enumerable.Range(1, 64).Select(i => (byte)i).Concat(new byte[64]), gtf.Skip(128));
+
+		// not a power of 2, 12x8 (3x2 blocks) then 6x4 (2x1 blocks): linear block rows at the base pitch
+		dds = WriteDds("linear.dds", 12, 8, 2, "DXT5", 128);
+		Run(dds);
+		gtf = File.ReadAllBytes(Path.ChangeExtension(dds, ".gtf"));
 
 		Assert.Equal(384, gtf.Length);
 		Assert.Equal(256u, BE32(gtf, 4));
