@@ -782,7 +782,7 @@ partial class Module
 							if(g_FlagAlignPitch != 0)
 							{
 								//we need pitch for one row, not width
-								outputSize += g_AlignPitchSize * (roundUp(height, 4) + 3) / 4;
+								outputSize += g_AlignPitchSize * ((roundUp(height, 4) + 3) / 4);
 							}
 							else
 							{

@@ -253,6 +253,7 @@ partial class Module
 			{
 				convertLinearToSwizzle(dstPtr, src, width, height, depth, bpp);
 			}
+			swapFloatComponents(dstPtr, width * height * depth * bpp, (uint)(*(int*)((byte*)dds + 8)));
 			return width * height * depth * dummy_components;
 		}
 
@@ -279,12 +280,13 @@ partial class Module
 			else
 			{
 				memcpy(dstPtr + y*pitch, src + y*width*bpp, width*bpp);
+				swapFloatComponents(dstPtr + y*pitch, width*bpp, (uint)(*(int*)((byte*)dds + 8)));
 			}
 		}
 		return pitch * rows;
 	}
 
-	// volume textures, slice by slice
+	// volume textures, level by level
 	public static unsafe uint kx(byte* dst,
 	                             CellUtilDDSTexture* dds,
 	                             uint dummy_components)
@@ -294,19 +296,13 @@ partial class Module
 		uint width2 = width;
 		uint height = (uint)(*(int*)((byte*)dds + 20));
 		uint depth  = (uint)(*(int*)((byte*)dds + 24));
-		uint bpp    = (uint)(*(int*)((byte*)dds + 12));
-		uint fmt    = (uint)(*(int*)((byte*)dds + 8));
-		uint slice;
 		int mip_index;
 
 		for(mip_index = 0; mip_index < *(int*)((byte*)dds + 28); mip_index++)
 		{
-			uint sliceSize = (uint)getImageSizePacked(width2, height, bpp, fmt);
+			// a level's slices lie one after another: the whole level at once, so that a swizzle interleaves the depth
 			int level = *(int*)((byte*)dds + 36 + mip_index*4);
-			for(slice = 0; slice < depth; slice++)
-			{
-				outputSize += kv(dds, (byte*)(level + (int)(slice*sliceSize)), width2, height, (uint)1, width, dst, outputSize, dummy_components, 1);
-			}
+			outputSize += kv(dds, (byte*)level, width2, height, depth, width, dst, outputSize, dummy_components, 1);
 			if(width2 != (uint)1)
 			{
 				width2 = width2/2;
@@ -321,6 +317,24 @@ partial class Module
 			}
 		}
 		return outputSize;
+	}
+
+	// the float formats' components big-endian, as the GTF's reader takes them:
+	// 16 bits each for 113, 32 bits each for 116
+	public static unsafe void swapFloatComponents(byte* p, uint bytes, uint fmt)
+	{
+		uint i;
+		if(fmt == (uint)113 || fmt == (uint)116)
+		{
+			swab((sbyte*)p, (sbyte*)p, (int)bytes);
+		}
+		if(fmt == (uint)116)
+		{
+			for(i = 0; i < bytes; i += 4)
+			{
+				swap((uint*)(p + i));
+			}
+		}
 	}
 
 	#endregion
@@ -436,6 +450,25 @@ partial class Module
 		return pitch;
 	}
 
+	// the pitch settings for one texture: the -a size as given, or with -f the texture's own pitch
+	// rounded up to 64, which its rows, its size and its header then share. A volume is counted at
+	// its base pitch (getGTFOutputFilesize), so neither applies to it.
+	public static unsafe void setTexturePitch(CellUtilDDSTexture* dds, uint option)
+	{
+		g_AlignPitchSize = g_OriginalAlignPitchSize;
+		setConvertOption(option);
+		if(*(int*)((byte*)dds + 24) > 0)
+		{
+			g_FlagAlignPitch = 0;
+			g_FlagForcePitch64 = 0;
+		}
+		else if(g_FlagForcePitch64 != 0)
+		{
+			g_AlignPitchSize = getPitch((byte)1, dds);
+			g_FlagAlignPitch = 1;
+		}
+	}
+
 	// bytes per output pixel: a 24-bit source gets a dummy fourth byte
 	public static unsafe uint dummyComponents(CellUtilDDSTexture* dds)
 	{
@@ -484,6 +517,7 @@ partial class Module
 				ret = -1;
 				break;
 			}
+			setTexturePitch(dds + loaded, option);
 			if(g_FlagAlignPitch != 0 && testPitch(dds + loaded) > 0)
 			{
 				Console.WriteLine("{0}: pitch size {1} is smaller than a row", new string(*(ddsFilePtr + loaded)), g_AlignPitchSize);
@@ -522,6 +556,7 @@ partial class Module
 			memset(image, 0, headerSize + textureSize);
 			for(i = 0; i < numberOfTextures; i++)
 			{
+				setTexturePitch(dds + i, option);
 				convertTexture(image + *(int*)((byte*)(attrib + i) + 4), dds + i, dummyComponents(dds + i));
 			}
 

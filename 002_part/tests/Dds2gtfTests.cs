@@ -13,16 +13,19 @@ public class Dds2gtfTests : IDisposable
 	public void Dispose() { Directory.Delete(dir, true); }
 
 	// A DDS file: "DDS ", the 124-byte header, then the images (texel bytes counting up from 1).
-	string WriteDds(string name, int width, int height, int mipmaps, string fourCC, int imageBytes)
+	// A depth above 0 makes a volume.
+	string WriteDds(string name, int width, int height, int mipmaps, string fourCC, int imageBytes, int depth = 0)
 	{
 		var header = new byte[128];
 		Action<int, uint> put = (o, v) => BitConverter.GetBytes(v).CopyTo(header, o);
 		put(0, 0x20534444);
 		put(4, 124);
-		put(8, 0x1007 | (mipmaps > 1 ? 0x20000u : 0));
+		put(8, 0x1007 | (mipmaps > 1 ? 0x20000u : 0) | (depth > 0 ? 0x800000u : 0));
 		put(12, (uint)height);
 		put(16, (uint)width);
+		put(24, (uint)depth);
 		put(28, (uint)mipmaps);
+		put(112, depth > 0 ? 0x200000u : 0);
 		put(76, 32);
 		if (fourCC != null)
 		{
@@ -47,9 +50,14 @@ public class Dds2gtfTests : IDisposable
 		{ UseShellExecute = false, RedirectStandardOutput = true };
 		using (var process = Process.Start(start))
 		{
-			string output = process.StandardOutput.ReadToEnd();
-			process.WaitForExit();
-			return output;
+			var output = process.StandardOutput.ReadToEndAsync();
+			// a heap overrun can leave the converter hung in its abort
+			if (!process.WaitForExit(30000))
+			{
+				process.Kill();
+				throw new TimeoutException("dds2gtf " + start.Arguments);
+			}
+			return output.Result;
 		}
 	}
 
@@ -124,6 +132,55 @@ public class Dds2gtfTests : IDisposable
 		// texels (x, y): (0,0) (1,0) (0,1) (1,1) (2,0) (3,0) (2,1) (3,1)
 		int[] order = { 0, 1, 4, 5, 2, 3, 6, 7 };
 		Assert.Equal(order.SelectMany(t => Enumerable.Range(t * 4 + 1, 4)).Select(i => (byte)i), gtf.Skip(128).Take(32));
+	}
+
+	[Fact]
+	public void ForcePitch64PadsTheRowsTheSizeAndTheHeaderAlike()
+	{
+		// 3x2: rows of 12 bytes at a pitch of 64
+		string dds = WriteDds("force.dds", 3, 2, 1, null, 24);
+		Run("-f", dds);
+		byte[] gtf = File.ReadAllBytes(Path.ChangeExtension(dds, ".gtf"));
+
+		Assert.Equal(256, gtf.Length);
+		Assert.Equal(128u, BE32(gtf, 20));
+		Assert.Equal(64u, BE32(gtf, 40));
+		Assert.Equal(Enumerable.Range(1, 12).Select(i => (byte)i).Concat(new byte[52]), gtf.Skip(128).Take(64));
+		Assert.Equal(Enumerable.Range(13, 12).Select(i => (byte)i).Concat(new byte[52]), gtf.Skip(192));
+	}
+
+	[Fact]
+	public void VolumeKeepsItsBasePitchAndIsSwizzledWhole()
+	{
+		// 4x4, 2 slices of 64 bytes
+		string dds = WriteDds("volume.dds", 4, 4, 1, null, 128, 2);
+		string aligned = Path.Combine(dir, "aligned.gtf");
+		Run("-a", "64", "-o", aligned, dds);
+		byte[] gtf = File.ReadAllBytes(aligned);
+
+		Assert.Equal(256, gtf.Length);
+		Assert.Equal(128u, BE32(gtf, 20));
+		Assert.Equal(3, gtf[26]);                         // 3D
+		Assert.Equal(2, BE16(gtf, 36));
+		Assert.Equal(16u, BE32(gtf, 40));                 // counted at the base pitch
+		Assert.Equal(Enumerable.Range(1, 128).Select(i => (byte)i), gtf.Skip(128));
+
+		Run("-s", dds);
+		gtf = File.ReadAllBytes(Path.ChangeExtension(dds, ".gtf"));
+		// texels 0-3: (0,0,0) (1,0,0) (0,1,0) (1,1,0), then slice 1's (0,0)
+		Assert.Equal(Enumerable.Range(65, 4).Select(i => (byte)i), gtf.Skip(128 + 4 * 4).Take(4));
+	}
+
+	[Fact]
+	public void HalfFloatComponentsAreWrittenBigEndian()
+	{
+		// FourCC 113, A16B16G16R16F: 2x1, 8 bytes a texel
+		string dds = WriteDds("half.dds", 2, 1, 1, "q\0\0\0", 16);
+		Run(dds);
+		byte[] gtf = File.ReadAllBytes(Path.ChangeExtension(dds, ".gtf"));
+
+		Assert.Equal(0xBA, gtf[24]);                      // W16_Z16_Y16_X16_FLOAT | linear
+		Assert.Equal(new byte[] { 2, 1, 4, 3, 6, 5, 8, 7, 10, 9, 12, 11, 14, 13, 16, 15 }, gtf.Skip(128).Take(16));
 	}
 
 	[Fact]
