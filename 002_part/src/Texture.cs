@@ -530,11 +530,18 @@ partial class Module
 			setupTextureHeader(attrib + loaded, dds + loaded, (uint)loaded,
 			                   getOffsetToTex(numberOfTextures, textureSize), size,
 			                   (byte)g_FlagSwizzle, (byte)g_FlagUnnormalize);
-			if(g_VerboseMode != 0)
+			if(g_VerboseMode != 0 || g_DetailedVerboseMode != 0)
 			{
 				Console.WriteLine("{0}: {1}x{2}, {3} mipmaps, {4} bytes", new string(*(ddsFilePtr + loaded)),
 				                  *(int*)((byte*)(dds + loaded) + 16), *(int*)((byte*)(dds + loaded) + 20),
 				                  *(int*)((byte*)(dds + loaded) + 28), size);
+			}
+			if(g_DetailedVerboseMode != 0)
+			{
+				byte* at = (byte*)(attrib + loaded);
+				Console.WriteLine("{0}: format 0x{1:x2}, {2} mipmaps, dimension {3}, cube map {4}, remap 0x{5:x4}, depth {6}, pitch {7}, offset {8}",
+				                  new string(*(ddsFilePtr + loaded)), *(at + 12), *(at + 13), *(at + 14), *(at + 15),
+				                  *(uint*)(at + 16), *(ushort*)(at + 24), *(uint*)(at + 28), *(uint*)(at + 32));
 			}
 
 			// each texture starts on a 128-byte boundary, unless packed
@@ -563,6 +570,22 @@ partial class Module
 			memcpy(image, &header, (uint)12);
 			memcpy(image + 12, attrib, (uint)(numberOfTextures * sizeof(CellGtfTextureAttribute)));
 			headerAttribEndianSwap((CellGtfFileHeader*)image, (CellGtfTextureAttribute*)(image + 12));
+			if(g_DebugDump != 0)
+			{
+				// the header as it is written: file header and attributes, 16 bytes to a line
+				int dumpSize = 12 + numberOfTextures * sizeof(CellGtfTextureAttribute);
+				for(i = 0; i < dumpSize; i++)
+				{
+					if(i % 16 == 15 || i == dumpSize - 1)
+					{
+						Console.WriteLine("{0:x2}", *(image + i));
+					}
+					else
+					{
+						Console.Write("{0:x2} ", *(image + i));
+					}
+				}
+			}
 
 			fp = fopen(outputFilePath, mode);
 			if(fp == null)
@@ -578,6 +601,10 @@ partial class Module
 			free(image);
 		}
 
+		if(ret < 0 && g_ErrorReport != 0)
+		{
+			Console.WriteLine("{0}: not written", new string(outputFilePath));
+		}
 		for(i = 0; i < loaded; i++)
 		{
 			free(*(byte**)(dds + i) - 128);

@@ -184,6 +184,27 @@ public class Dds2gtfTests : IDisposable
 	}
 
 	[Fact]
+	public void ReportSwitchesPrintTheHeaderAndTheFailure()
+	{
+		string dds = WriteDds("report.dds", 2, 1, 1, null, 8);
+		string[] lines = Run("-V", "-d", dds).Split(new[] { '\n' }, StringSplitOptions.RemoveEmptyEntries);
+		byte[] gtf = File.ReadAllBytes(Path.ChangeExtension(dds, ".gtf"));
+
+		// -V: the -v line, then the attribute as the header holds it
+		Assert.StartsWith(dds + ": 2x1, 1 mipmaps", lines[0]);
+		Assert.EndsWith(", pitch " + BE32(gtf, 40) + ", offset " + BE32(gtf, 44), lines[1]);
+		// -d: the 12-byte file header and the 36-byte attribute, as written
+		Assert.Equal(3, lines.Length - 2);
+		Assert.Equal(string.Join(" ", gtf.Take(16).Select(b => b.ToString("x2"))), lines[2]);
+
+		// -e: a failed run says that the output was not written
+		string bad = Path.Combine(dir, "bad.dds");
+		File.WriteAllBytes(bad, new byte[4]);
+		Assert.EndsWith(Path.ChangeExtension(bad, ".gtf") + ": not written\n", Run("-e", bad));
+		Assert.DoesNotContain("not written", Run("-e", dds));
+	}
+
+	[Fact]
 	public void OutputSwitchNamesTheFile()
 	{
 		string dds = WriteDds("in.dds", 4, 2, 1, null, 32);
