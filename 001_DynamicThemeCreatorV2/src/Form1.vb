@@ -108,103 +108,103 @@ Partial Public Class Form1
             ' ReadByte throws EndOfStreamException. Any longer tail is dropped.
             Dim datatowrite(3369567) As Byte
             Dim filea As New FileStream(My.Application.Info.DirectoryPath & "\Original Anim_1\Angel Senki\anim_1", FileMode.Open)
-            Dim reada As New BinaryReader(filea)
-            For i = 0 To 3369567
-                datatowrite(i) = reada.ReadByte()
-            Next
-            reada.Close()
+            Using reada As New BinaryReader(filea)
+                For i = 0 To 3369567
+                    datatowrite(i) = reada.ReadByte()
+                Next
+            End Using
 
             ' Bounds are inclusive, so 68288 to 1466544 takes 1398257 bytes from the start of the
             ' converted file. The file must be at least that long. The twelve splice ranges never
             ' overlap and all end before 3369567, so their order does not matter. Bytes outside
             ' them keep the template's values.
             Dim fileb As New FileStream(tempfiles(11), FileMode.Open)
-            Dim readb As New BinaryReader(fileb)
-            For i = 68288 To 1466544
-                datatowrite(i) = readb.ReadByte()
-            Next
-            readb.Close()
+            Using readb As New BinaryReader(fileb)
+                For i = 68288 To 1466544
+                    datatowrite(i) = readb.ReadByte()
+                Next
+            End Using
 
             Dim filee As New FileStream(tempfiles(5), FileMode.Open)
-            Dim reade As New BinaryReader(filee)
-            For i = 2468160 To 3082672
-                datatowrite(i) = reade.ReadByte()
-            Next
-            reade.Close()
+            Using reade As New BinaryReader(filee)
+                For i = 2468160 To 3082672
+                    datatowrite(i) = reade.ReadByte()
+                Next
+            End Using
 
             ProgressBar5.Value = 30
 
             Dim filef As New FileStream(tempfiles(6), FileMode.Open)
-            Dim readf As New BinaryReader(filef)
-            For i = 2135520 To 2463312
-                datatowrite(i) = readf.ReadByte()
-            Next
-            readf.Close()
+            Using readf As New BinaryReader(filef)
+                For i = 2135520 To 2463312
+                    datatowrite(i) = readf.ReadByte()
+                Next
+            End Using
 
             Dim fileg As New FileStream(tempfiles(7), FileMode.Open)
-            Dim readg As New BinaryReader(fileg)
-            For i = 1803056 To 2130848
-                datatowrite(i) = readg.ReadByte()
-            Next
-            readg.Close()
+            Using readg As New BinaryReader(fileg)
+                For i = 1803056 To 2130848
+                    datatowrite(i) = readg.ReadByte()
+                Next
+            End Using
 
             Dim fileh As New FileStream(tempfiles(8), FileMode.Open)
-            Dim readh As New BinaryReader(fileh)
-            For i = 1470768 To 1798560
-                datatowrite(i) = readh.ReadByte()
-            Next
-            readh.Close()
+            Using readh As New BinaryReader(fileh)
+                For i = 1470768 To 1798560
+                    datatowrite(i) = readh.ReadByte()
+                Next
+            End Using
 
             Dim filei As New FileStream(tempfiles(4), FileMode.Open)
-            Dim readi As New BinaryReader(filei)
-            For i = 23488 To 67760
-                datatowrite(i) = readi.ReadByte()
-            Next
-            readi.Close()
+            Using readi As New BinaryReader(filei)
+                For i = 23488 To 67760
+                    datatowrite(i) = readi.ReadByte()
+                Next
+            End Using
 
 
             Dim filej As New FileStream(tempfiles(10), FileMode.Open)
-            Dim readj As New BinaryReader(filej)
-            For i = 3281120 To 3356112
-                datatowrite(i) = readj.ReadByte()
-            Next
-            readj.Close()
+            Using readj As New BinaryReader(filej)
+                For i = 3281120 To 3356112
+                    datatowrite(i) = readj.ReadByte()
+                Next
+            End Using
 
 
             Dim filek As New FileStream(tempfiles(9), FileMode.Open)
-            Dim readk As New BinaryReader(filek)
-            For i = 3356640 To 3369552
-                datatowrite(i) = readk.ReadByte()
-            Next
-            readk.Close()
+            Using readk As New BinaryReader(filek)
+                For i = 3356640 To 3369552
+                    datatowrite(i) = readk.ReadByte()
+                Next
+            End Using
 
             Dim filel As New FileStream(tempfiles(0), FileMode.Open)
-            Dim readl As New BinaryReader(filel)
-            For i = 3259616 To 3280607
-                datatowrite(i) = readl.ReadByte()
-            Next
-            readl.Close()
+            Using readl As New BinaryReader(filel)
+                For i = 3259616 To 3280592
+                    datatowrite(i) = readl.ReadByte()
+                Next
+            End Using
 
             Dim filem As New FileStream(tempfiles(1), FileMode.Open)
-            Dim readm As New BinaryReader(filem)
-            For i = 3212288 To 3233264
-                datatowrite(i) = readm.ReadByte()
-            Next
-            readm.Close()
+            Using readm As New BinaryReader(filem)
+                For i = 3212288 To 3233264
+                    datatowrite(i) = readm.ReadByte()
+                Next
+            End Using
 
             Dim filen As New FileStream(tempfiles(2), FileMode.Open)
-            Dim readn As New BinaryReader(filen)
-            For i = 3087952 To 3108928
-                datatowrite(i) = readn.ReadByte()
-            Next
-            readn.Close()
+            Using readn As New BinaryReader(filen)
+                For i = 3087952 To 3108928
+                    datatowrite(i) = readn.ReadByte()
+                Next
+            End Using
 
             Dim fileo As New FileStream(tempfiles(3), FileMode.Open)
-            Dim reado As New BinaryReader(fileo)
-            For i = 3114208 To 3201744
-                datatowrite(i) = reado.ReadByte()
-            Next
-            reado.Close()
+            Using reado As New BinaryReader(fileo)
+                For i = 3114208 To 3201744
+                    datatowrite(i) = reado.ReadByte()
+                Next
+            End Using
 
 
             ProgressBar5.Value = 40

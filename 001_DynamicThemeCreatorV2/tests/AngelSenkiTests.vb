@@ -54,6 +54,8 @@ Public Class AngelSenkiTests
         Assert.Equal(New Byte() {2, 2, 0, 0}, data.Skip(68288).Take(4))
         Assert.All(data.Skip(68288 + 128).Take(1398257 - 128), Sub(b) Assert.Equal(0, b))
         Assert.Equal(templatebytes(68287), data(68287))
+        ' 00.dds's splice takes as many bytes as 01.dds's and 02.dds's: the template's bytes after it stay
+        Assert.Equal(templatebytes.Skip(3280593).Take(15), data.Skip(3280593).Take(15))
         ' the ticked range zeroed, its neighbours and the unticked ranges kept
         Assert.All(data.Skip(68048).Take(65), Sub(b) Assert.Equal(0, b))
         Assert.Equal(templatebytes(68047), data(68047))

@@ -125,7 +125,7 @@ partial class Module
 		{
 			// abort with invalid param
 			ks(a);
-			exit((int)0);
+			exit((int)1);
 		}
 
 		return a;
@@ -146,12 +146,18 @@ partial class Module
 	}
 	
 	
-	// output file path sets here
-	public static unsafe void setOutputFilePath(GTFConverter* a,
-	                                            sbyte* path)
+	// output file path sets here: < 0 when it is longer than its field (to +511)
+	public static unsafe int setOutputFilePath(GTFConverter* a,
+	                                           sbyte* path)
 	{
 		sbyte* p = path;
 		sbyte c;
+
+		if(strlen(path) > (uint)256)
+		{
+			Console.WriteLine("dds2gtf: output file path too long");
+			return -1;
+		}
 
 		sbyte* o = (sbyte*) (((sbyte*) a + 255) - (long)path);
 		do
@@ -162,6 +168,7 @@ partial class Module
 		}
 		while(c!=0);
 
+		return 0;
 	}
 	#endregion
 	
@@ -193,7 +200,7 @@ partial class Module
 		}
 
 		// custom pitch size
-		if(((uint)(*(int*)((sbyte*)a + 512)) | (uint)128) != (uint)0)
+		if(((uint)(*(int*)((sbyte*)a + 512)) & (uint)128) != (uint)0)
 		{
 			uint pitch_size = (uint)(*(int*)((sbyte*)a + 262660));
 			if(pitch_size > (uint)0)

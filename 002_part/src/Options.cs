@@ -39,7 +39,7 @@ partial class Module
 		Console.WriteLine("  -f          force pitch to a multiple of 64");
 	}
 
-	// parse the command line into the converter: < 0 on an unknown switch or no input
+	// parse the command line into the converter: < 0 on an unknown switch, no input or an output path too long
 	public static unsafe int kj(GTFConverter* a, int argc, sbyte** argv)
 	{
 		int i;
@@ -73,7 +73,10 @@ partial class Module
 						return -1;
 					}
 					i++;
-					setOutputFilePath(a, *(argv + i));
+					if(setOutputFilePath(a, *(argv + i)) < 0)
+					{
+						return -1;
+					}
 					break;
 				case 's': option = option | (uint)1;   break;
 				case 'e': option = option | (uint)2;   break;

@@ -213,6 +213,11 @@ public class Dds2gtfTests : IDisposable
 
 		Assert.Equal(256, File.ReadAllBytes(output).Length);
 		Assert.False(File.Exists(Path.ChangeExtension(dds, ".gtf")));
+
+		// a path longer than the converter's 257-byte field is refused, not copied past it
+		string longer = Path.Combine(dir, new string('a', 120), new string('b', 120), "out.gtf");
+		Assert.Contains("output file path too long", Run(dds, "-o", longer));
+		Assert.Equal(new[] { dds, output }, Directory.GetFileSystemEntries(dir).OrderBy(f => f));
 	}
 
 	[Fact]
