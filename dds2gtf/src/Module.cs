@@ -134,7 +134,7 @@ partial class Module
 	public static int isDigit(sbyte a)
 	{
 		int value;
-		if(((((((a >= '0') && (a <= '9')) ? true : false) ? 1 : 0) != 0) ? true : false)||false)
+		if((a >= '0') && (a <= '9'))
 		{
 			value = (int)1;
 		}
@@ -175,7 +175,6 @@ partial class Module
 	#region Convert Texture
 	public static unsafe uint power(GTFConverter* a, uint x, uint p)
 	{
-		uint ret;
 		uint n = (uint) 1;
 		if( (uint)0 < p )
 		{
@@ -186,8 +185,7 @@ partial class Module
 			} while( i > (uint)0);
 		}
 		
-		ret = n;
-		return ret;
+		return n;
 	}
 
 	public static unsafe void convert(GTFConverter* a)
@@ -219,9 +217,7 @@ partial class Module
 
 	public static uint alignSize(uint x, uint pad)
 	{
-		uint result;
-		result = ((((x + pad) - 1) / pad) * pad);
-		return result;
+		return ((((x + pad) - 1) / pad) * pad);
 	}
 
 	public static unsafe uint convert2DTexture(byte* dst,
@@ -385,15 +381,12 @@ partial class Module
 	
 	public static uint roundUp(uint x, uint pad)
 	{
-		uint result;
-		result = ((((x + pad) - 1) / pad) * pad);
-		return result;
+		return ((((x + pad) - 1) / pad) * pad);
 	}
 	
 	public static int isPowOf2(uint x)
 	{
-		bool b = ((x & (x - 1)) == (uint)0);
-		return b ? 1 : 0;
+		return ((x & (x - 1)) == (uint)0) ? 1 : 0;
 	}
 	
 	public unsafe static void swap(uint* x)
@@ -518,9 +511,7 @@ partial class Module
 	
 	public static uint log2(uint x)
 	{
-		uint ret;
-		ret = ((uint)31 - clz(x));
-		return ret;
+		return ((uint)31 - clz(x));
 	}
 	
 	public unsafe static int isS3TC(CellUtilDDSTexture* dds)
@@ -553,9 +544,8 @@ partial class Module
 	public unsafe static int isDimensionPowerOf2(CellUtilDDSTexture* dds)
 	{
 		int ret;
-		if(((isPowOf2( (uint)(*(int*)((byte*)dds + 16))) != (int)0) && 
-		    (isPowOf2( (uint)(*(int*)((byte*)dds + 20))) != (int)0) ? true : false) 
-		    ||false)
+		if((isPowOf2( (uint)(*(int*)((byte*)dds + 16))) != (int)0) && 
+		    (isPowOf2( (uint)(*(int*)((byte*)dds + 20))) != (int)0))
 		{
 			ret = (int)1;
 		}
@@ -629,10 +619,9 @@ partial class Module
 			
 	public static int isFloatTexture(uint format)
 	{
-		uint fmt = format;
 		int ret;
-		if((fmt >= (uint)111) &&
-		   ((fmt <= (uint)114) || (fmt == (uint)116)))
+		if((format >= (uint)111) &&
+		   ((format <= (uint)114) || (format == (uint)116)))
 		{
 			ret = (int)1;
 		}
@@ -648,7 +637,6 @@ partial class Module
 	{
 		uint outputSize = (uint)0;
 		uint muliple_of_128;
-		uint ret;
 		
 		uint width = (uint)(*(int*)((byte*)dds + 16));
 		uint depth;
@@ -746,7 +734,6 @@ partial class Module
 					depth = depth/(uint)2;
 				}
 			} // creating all mipmaps
-			ret = outputSize;
 
 		} // end of volume texture processing
 		else
@@ -830,10 +817,9 @@ partial class Module
 				} // MIP level
 				
 			}// faces
-			ret = outputSize;
 		} // this path == 1 face for cube map
 		
-		return ret;
+		return outputSize;
 	}
 	
 	public unsafe static byte getGcmTextureFormat(CellUtilDDSTexture* dds,
@@ -871,8 +857,7 @@ partial class Module
 		{
 			ret = (byte)(ret | 0x40);
 		}
-		byte gcm = ret;
-		return gcm;
+		return ret;
 	}
 
 	public unsafe static int testPitch(CellUtilDDSTexture* dds)
@@ -913,8 +898,7 @@ partial class Module
 			srcPitch = *(int*)((byte*)dds + 16) * height;
 		}
 		
-		int ret = (int)((uint) srcPitch - (uint)tgtPitch);
-		return ret;
+		return srcPitch - tgtPitch;
 	}
 	
 	public unsafe static void setupFileHeader( CellGtfFileHeader *header, uint Version, uint Size, uint numAttribute)
@@ -977,8 +961,7 @@ partial class Module
 			*((bool*) gtf_attrib + 15) = false;
 		}
 	
-		uint remap = (uint) getRemap( dds );
-		*(int*)((byte*)gtf_attrib + 16) = (int) remap;
+		*(int*)((byte*)gtf_attrib + 16) = (int) getRemap( dds );
 	
 		*(short*)((byte*)gtf_attrib + 20) = (short)(*(int*)((byte*)dds + 16));
 		*(short*)((byte*)gtf_attrib + 22) = (short)(*(int*)((byte*)dds + 20));
@@ -1012,8 +995,7 @@ partial class Module
 			totalHeaderSize = roundUp( totalHeaderSize, (uint)128 ); 
 		}
 
-		uint ret = totalHeaderSize;
-		return ret;
+		return totalHeaderSize;
 	}
 	
 	public static uint getOffsetToTex(int fileCount, uint output_texturesize)
@@ -1023,26 +1005,22 @@ partial class Module
 		OffsetToTex = getTotalHeaderSize(fileCount);
 		
 		OffsetToTex = OffsetToTex + output_texturesize;
-		uint ret = OffsetToTex;
-		return ret;
+		return OffsetToTex;
 	}
 
 	public unsafe static byte* alignPointer(byte* x, uint pad)
 	{
-		byte* result;
-		result = (byte*)((((ulong)x + (ulong)pad - 1) / (ulong)pad) * (ulong)pad); 
-		return result;
+		return (byte*)((((ulong)x + (ulong)pad - 1) / (ulong)pad) * (ulong)pad);
 	}
 
 	public static int getImageSizePacked(uint w, uint h, uint components, uint format)
 	{
 		int imageSize = 0;
-		uint fmt = format;
-		if(fmt == (uint)0x83f1)
+		if(format == (uint)0x83f1)
 		{
 			imageSize = (int)(((w + 3)/4) * ((h + 3)/4))*8;
 		}
-		else if((fmt > (uint)0x83f1)&&(fmt <= (uint)0x83f3))
+		else if((format > (uint)0x83f1)&&(format <= (uint)0x83f3))
 		{
 			imageSize = (int)(((w + 3)/4) * ((h + 3)/4))*16;
 		}
@@ -1050,19 +1028,17 @@ partial class Module
 		{
 			imageSize = (int)(w * h * components);
 		}
-		int ret = imageSize;
-		return ret;
+		return imageSize;
 	}
 	
 	public static int getImageSize(uint w, uint h, uint components, uint format)
 	{
 		int imageSize = 0;
-		uint fmt = format;
-		if(fmt == (uint)0x83f1)
+		if(format == (uint)0x83f1)
 		{
 			imageSize = (int)(((w+3)/4)*((h+3)/4))*8;
 		}
-		else if((fmt > (uint)0x83f1)&&(fmt <= (uint)0x83f3))
+		else if((format > (uint)0x83f1)&&(format <= (uint)0x83f3))
 		{
 			imageSize = (int)(((w+3)/4)*((h+3)/4))*16;
 		}
@@ -1070,8 +1046,7 @@ partial class Module
 		{
 			imageSize = (int)(w*h * components);
 		}
-		int ret = imageSize;
-		return ret;
+		return imageSize;
 	}
 	
 	public static int cellUtilTextureMemorySize(uint width,
@@ -1080,8 +1055,7 @@ partial class Module
 	                                            uint format,
 	                                            uint isCubemap)
 	{
-		int sizeInBytes = (int)0;
-		return sizeInBytes;
+		return 0;
 	}
 
 	#region swizzle
@@ -1130,8 +1104,7 @@ partial class Module
 				i = i + (uint)1;
 			}
 		}
-		uint ret = r;
-		return ret;
+		return r;
 	}
 
 
@@ -1176,23 +1149,19 @@ partial class Module
 			{
 				for(x = 0; x < width; x++)
 				{
-					uint c;
 					if(log2bpp >= (uint)3)
 					{
-						c = swizzleIndex(v, x, z, log2height, log2width, log2depth) << (int) log2bpp;
+						dst_offset = swizzleIndex(v, x, z, log2height, log2width, log2depth) << (int) log2bpp;
 					}
 					else
 					{
-						c = swizzleIndex(x, v, z, log2width, log2height, log2depth) << (int) log2bpp;
+						dst_offset = swizzleIndex(x, v, z, log2width, log2height, log2depth) << (int) log2bpp;
 					}
-					dst_offset = c;
 					src_offset = ((((z * width) * height) + ((v * width) + x))) <<(int) log2bpp;
 	
 					byte* s = src_tex + src_offset;
 					byte* t = dst_tex + dst_offset;
-					uint j;
-	
-					j = (uint)1 << (int)log2bpp;
+					uint j = (uint)1 << (int)log2bpp;
 					for (i = 0 ; i < j ; i++)
 					{
 						*((sbyte*) t + (int) i) = *((sbyte*) s + (int) i);
@@ -1204,8 +1173,7 @@ partial class Module
 	#endregion
 	public unsafe static uint getRemap(CellUtilDDSTexture* dds)
 	{
-		uint remap = lm( (CellUtilDDSPixelFormat*)((byte*) dds + 420));
-		return remap;
+		return lm( (CellUtilDDSPixelFormat*)((byte*) dds + 420));
 	}
 	#region helper
 	public static int countBit(uint bits)
@@ -1221,8 +1189,7 @@ partial class Module
 			}
 		}
 		
-		int ret = count;
-		return ret;
+		return count;
 	}
 
 	
