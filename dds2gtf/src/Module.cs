@@ -102,11 +102,11 @@ partial class Module
 
 	public static unsafe GTFConverter* initConverter(GTFConverter* a)
 	{
-		*(sbyte*)a = (sbyte)0;
-		*((sbyte*)a + 255) = (sbyte)0;                  // output file path
-		*(int*)((sbyte*)a + 262664) = (int)0;           // number of textures
-		*(int*)((sbyte*)a + 512) = (int)0;              // convert option
-		*(int*)((sbyte*)a + 262660) = (int)0;           // pitch size
+		*(sbyte*)a = 0;
+		*((sbyte*)a + 255) = 0;                  // output file path
+		*(int*)((sbyte*)a + 262664) = 0;           // number of textures
+		*(int*)((sbyte*)a + 512) = 0;              // convert option
+		*(int*)((sbyte*)a + 262660) = 0;           // pitch size
 
 		return a;
 	}
@@ -116,16 +116,16 @@ partial class Module
 	                                                 int argc,
 	                                                 sbyte** argv)
 	{
-		*(sbyte*)a = (sbyte)0;
-		*((sbyte*)a + 255) = (sbyte)0;                  // output file path
-		*(int*)((sbyte*)a + 262664) = (int)0;           // number of textures
-		*(int*)((sbyte*)a + 512) = (int)0;              // convert option
+		*(sbyte*)a = 0;
+		*((sbyte*)a + 255) = 0;                  // output file path
+		*(int*)((sbyte*)a + 262664) = 0;           // number of textures
+		*(int*)((sbyte*)a + 512) = 0;              // convert option
 
 		if(kj(a, argc, argv) < 0)
 		{
 			// abort with invalid param
 			ks(a);
-			exit((int)1);
+			exit(1);
 		}
 
 		return a;
@@ -136,11 +136,11 @@ partial class Module
 		int value;
 		if((a >= '0') && (a <= '9'))
 		{
-			value = (int)1;
+			value = 1;
 		}
 		else
 		{
-			value = (int)0;
+			value = 0;
 		}
 		return value;
 	}
@@ -153,7 +153,7 @@ partial class Module
 		sbyte* p = path;
 		sbyte c;
 
-		if(strlen(path) > (uint)256)
+		if(strlen(path) > 256)
 		{
 			Console.WriteLine("dds2gtf: output file path too long");
 			return -1;
@@ -175,14 +175,14 @@ partial class Module
 	#region Convert Texture
 	public static unsafe uint power(GTFConverter* a, uint x, uint p)
 	{
-		uint n = (uint) 1;
-		if( (uint)0 < p )
+		uint n = 1;
+		if( 0 < p )
 		{
 			uint i = p;
 			do {
 				n = n*x;
 				i = i-1;
-			} while( i > (uint)0);
+			} while( i > 0);
 		}
 		
 		return n;
@@ -198,10 +198,10 @@ partial class Module
 		}
 
 		// custom pitch size
-		if(((uint)(*(int*)((sbyte*)a + 512)) & (uint)128) != (uint)0)
+		if(((uint)(*(int*)((sbyte*)a + 512)) & 128) != 0)
 		{
 			uint pitch_size = (uint)(*(int*)((sbyte*)a + 262660));
-			if(pitch_size > (uint)0)
+			if(pitch_size > 0)
 			{
 				dds2gtf_set_pitch_size(pitch_size);
 			}
@@ -238,22 +238,22 @@ partial class Module
 			for (mip_index = 0 ; (uint)mip_index < (uint)(*(int*)((byte*)dds + 28)); mip_index++)
 			{
 				dstPtr = (byte*)(*(int*)((byte*)dds + 36 + (int) (faces*64) + (int) (mip_index*4)));
-				outputSize += kv(dds, dstPtr, width2, height, (uint)1, width, dst, outputSize, dummy_components, 1);
-				if(width2 != (uint)1)
+				outputSize += kv(dds, dstPtr, width2, height, 1, width, dst, outputSize, dummy_components, 1);
+				if(width2 != 1)
 				{
 					width2 = width2/2;
 				}
-				if(height != (uint)1)
+				if(height != 1)
 				{
 					height = height/2;
 				}
 			}
 
 			if ((g_FlagPack == 0)&&
-					((g_FlagSwizzle != 0 && isSwizzlable( dds )!= (int)0) || (isS3TC( dds ) != (int)0)))
+					((g_FlagSwizzle != 0 && isSwizzlable( dds )!= 0) || (isS3TC( dds ) != 0)))
 			{
 				// padding the size to 128
-				outputSize = alignSize(outputSize, (uint)128);
+				outputSize = alignSize(outputSize, 128);
 			}
 			
 		}
@@ -265,7 +265,7 @@ partial class Module
 	                                         uint dummy_components)
 	{
 		uint ret;
-		if((uint)(*(int*)((byte*)dds + 24)) > (uint)0)
+		if((uint)(*(int*)((byte*)dds + 24)) > 0)
 		{
 			ret = kx(dst, dds, dummy_components);
 		}
@@ -281,7 +281,7 @@ partial class Module
 
 	public static void setConvertOption(uint option)
 	{
-		if((option & (uint)1) != (uint)0)
+		if((option & 1) != 0)
 		{
 			g_FlagSwizzle = 1;
 		}
@@ -290,7 +290,7 @@ partial class Module
 			g_FlagSwizzle = 0;
 		}
 
-		if ((option & (uint)32) != (uint)0)
+		if ((option & 32) != 0)
 		{
 			g_FlagPack = 1;
 		}
@@ -299,7 +299,7 @@ partial class Module
 			g_FlagPack = 0;
 		}
 
-		if ((option & (uint)16) != (uint)0)
+		if ((option & 16) != 0)
 		{
 			g_FlagUnnormalize = 1;
 		}
@@ -308,7 +308,7 @@ partial class Module
 			g_FlagUnnormalize = 0;
 		}
 
-		if ((option & (uint)4) != (uint)0)
+		if ((option & 4) != 0)
 		{
 			g_VerboseMode = 1;
 		}
@@ -317,7 +317,7 @@ partial class Module
 			g_VerboseMode = 0;
 		}
 
-		if ((option & (uint)64) != (uint)0)
+		if ((option & 64) != 0)
 		{
 			g_DetailedVerboseMode = 1;
 		}
@@ -326,7 +326,7 @@ partial class Module
 			g_DetailedVerboseMode = 0;
 		}
 
-		if ((option & (uint)2) != (uint)0)
+		if ((option & 2) != 0)
 		{
 			g_ErrorReport = 1;
 		}
@@ -335,7 +335,7 @@ partial class Module
 			g_ErrorReport = 0;
 		}
 
-		if ((option & (uint)256) != (uint)0)
+		if ((option & 256) != 0)
 		{
 			g_FlagForcePitch64 = 1;
 		}
@@ -345,7 +345,7 @@ partial class Module
 		}
 
 
-		if ((option & (uint)128) != (uint)0)
+		if ((option & 128) != 0)
 		{
 			g_FlagAlignPitch = 1;
 		}
@@ -357,7 +357,7 @@ partial class Module
 			g_AlignPitchSize = 0;
 		}
 
-		if ((option & (uint)8) != (uint)0)
+		if ((option & 8) != 0)
 		{
 			g_DebugDump = 1;
 		}
@@ -386,7 +386,7 @@ partial class Module
 	
 	public static int isPowOf2(uint x)
 	{
-		return ((x & (x - 1)) == (uint)0) ? 1 : 0;
+		return ((x & (x - 1)) == 0) ? 1 : 0;
 	}
 	
 	public unsafe static void swap(uint* x)
@@ -471,35 +471,35 @@ partial class Module
 		uint c;
 		uint val;
 		uint ret;
-		c = (uint) 32;
+		c = 32;
 		val = x >> 16;
-		if(val != (uint)0)
+		if(val != 0)
 		{
-			c = c - (uint)16;
+			c = c - 16;
 			x = val;
 		}
 		val = x >> 8;
-		if(val != (uint)0)
+		if(val != 0)
 		{
-			c = c - (uint)8;
+			c = c - 8;
 			x = val;
 		}
 		val = x >> 4;
-		if(val != (uint)0)
+		if(val != 0)
 		{
-			c = c - (uint)4;
+			c = c - 4;
 			x = val;
 		}
 		val = x >> 2;
-		if(val != (uint)0)
+		if(val != 0)
 		{
-			c = c - (uint)2;
+			c = c - 2;
 			x = val;
 		}
 		val = x >> 1;
-		if(val != (uint) 0)
+		if(val != 0)
 		{
-			ret = c - (uint)2;
+			ret = c - 2;
 		}
 		else
 		{
@@ -511,7 +511,7 @@ partial class Module
 	
 	public static uint log2(uint x)
 	{
-		return ((uint)31 - clz(x));
+		return (31 - clz(x));
 	}
 	
 	public unsafe static int isS3TC(CellUtilDDSTexture* dds)
@@ -523,20 +523,20 @@ partial class Module
 		int ret;
 		switch(fmt)
 		{
-			case (uint)0x83f1:
-				ret = (int)1;
+			case 0x83f1:
+				ret = 1;
 				break;
 			
-			case (uint)0x83f2:
-				ret = (int)3;
+			case 0x83f2:
+				ret = 3;
 				break;				
 
-			case (uint)0x83f3:
-				ret = (int)5;
+			case 0x83f3:
+				ret = 5;
 				break;
 			
 			default:
-				ret = (int)0;
+				ret = 0;
 				break;
 		}
 		return ret;
@@ -544,14 +544,14 @@ partial class Module
 	public unsafe static int isDimensionPowerOf2(CellUtilDDSTexture* dds)
 	{
 		int ret;
-		if((isPowOf2( (uint)(*(int*)((byte*)dds + 16))) != (int)0) && 
-		    (isPowOf2( (uint)(*(int*)((byte*)dds + 20))) != (int)0))
+		if((isPowOf2( (uint)(*(int*)((byte*)dds + 16))) != 0) && 
+		    (isPowOf2( (uint)(*(int*)((byte*)dds + 20))) != 0))
 		{
-			ret = (int)1;
+			ret = 1;
 		}
 		else
 		{
-			ret = (int)0;
+			ret = 0;
 		}
 		
 		return ret;
@@ -560,13 +560,13 @@ partial class Module
 	public unsafe static int isDepthPowerOf2(CellUtilDDSTexture* dds)
 	{
 		int ret;
-		if(isPowOf2( (uint)(*(int*)((byte*)dds + 24))) != (int)0)
+		if(isPowOf2( (uint)(*(int*)((byte*)dds + 24))) != 0)
 		{
-			ret = (int)1;
+			ret = 1;
 		}
 		else
 		{
-			ret = (int)0;
+			ret = 0;
 		}
 
 		return ret;
@@ -620,14 +620,14 @@ partial class Module
 	public static int isFloatTexture(uint format)
 	{
 		int ret;
-		if((format >= (uint)111) &&
-		   ((format <= (uint)114) || (format == (uint)116)))
+		if((format >= 111) &&
+		   ((format <= 114) || (format == 116)))
 		{
-			ret = (int)1;
+			ret = 1;
 		}
 		else
 		{
-			ret = (int)0;
+			ret = 0;
 		}
 		return ret;
 	}
@@ -635,7 +635,7 @@ partial class Module
 	public unsafe static uint getGTFOutputFilesize(CellUtilDDSTexture* dds,
 	                                               uint dummy_component)
 	{
-		uint outputSize = (uint)0;
+		uint outputSize = 0;
 		uint muliple_of_128;
 		
 		uint width = (uint)(*(int*)((byte*)dds + 16));
@@ -646,7 +646,7 @@ partial class Module
 		int isS3tcTexture;
 		uint ii;
 		// volume texture
-		if((uint)(*(int*)((byte*)dds + 24)) > (uint)0)
+		if((uint)(*(int*)((byte*)dds + 24)) > 0)
 		{
 			depth = (uint)(*(int*)((byte*)dds + 24));
 			width2 = (uint)(*(int*)((byte*)dds + 16));
@@ -666,7 +666,7 @@ partial class Module
 						{
 							outputSize += (uint) getImageSize( width2, height, dummy_component, (uint)(*(int*)((byte*)dds + 8)));
 							
-							outputSize = roundUp( outputSize, (uint)1 );
+							outputSize = roundUp( outputSize, 1 );
 						}
 						else
 						{
@@ -680,29 +680,29 @@ partial class Module
 						{
 							outputSize += (uint) getImageSize( width2, height, dummy_component, (uint)(*(int*)((byte*)dds + 8)));
 
-							outputSize = roundUp( outputSize, (uint)1 );
+							outputSize = roundUp( outputSize, 1 );
 						}
 						else
 						{
 							outputSize += (uint) getImageSize( width, height, dummy_component, (uint)(*(int*)((byte*)dds + 8)));
 
-							outputSize = roundUp( outputSize, (uint)1 );
+							outputSize = roundUp( outputSize, 1 );
 						}
 					}
 				} // creating volume
 				
 				if((isS3TC( dds ) != 0)&&
-				    (isDimensionPowerOf2( dds ) == (int)0))
+				    (isDimensionPowerOf2( dds ) == 0))
 				{
 					int n;
 
 					if(isS3tcTexture != 1)
 					{
-						n = (int)16;
+						n = 16;
 					}
 					else
 					{
-						n = (int)8;
+						n = 8;
 					}
 					
 					muliple_of_128 = ((roundUp( width, 4 ) + 3) / 4) * (uint)n;
@@ -711,27 +711,27 @@ partial class Module
 				else if((g_FlagSwizzle != 0) &&
 						  (isSwizzlable( dds ) != 0))
 				{
-					outputSize = roundUp( outputSize, (uint)1 );
+					outputSize = roundUp( outputSize, 1 );
 				}
 				else
 				{
-					outputSize = roundUp( outputSize, (uint)1 );
+					outputSize = roundUp( outputSize, 1 );
 				}
 
 				// proceed to next MIP map level.
 				// Because of half-float, mipmap can't have float caluation
 				//  width_of_mip *0.5f might result as 63.999 etc in this case, using uint is best
-				if(width2 != (uint)1)
+				if(width2 != 1)
 				{
-					width2  = width2 /(uint)2;
+					width2  = width2 /2;
 				}
-				if(height!= (uint)1)
+				if(height!= 1)
 				{
-					height = height/(uint)2;
+					height = height/2;
 				}
-				if(depth != (uint)1)
+				if(depth != 1)
 				{
-					depth = depth/(uint)2;
+					depth = depth/2;
 				}
 			} // creating all mipmaps
 
@@ -751,12 +751,12 @@ partial class Module
 				width2 = (uint)(*(int*)((byte*)dds + 16));
 				height = (uint)(*(int*)((byte*)dds + 20));
 		
-				if(face > (uint)0)
+				if(face > 0)
 				{
 					if(((g_FlagSwizzle != 0) && (isSwizzlable(dds) != 0 ) || 
 					     (isS3TC( dds )!= 0)))
 					{
-						outputSize = roundUp( outputSize, (uint)128 );
+						outputSize = roundUp( outputSize, 128 );
 					}
 				}
 			
@@ -806,13 +806,13 @@ partial class Module
 						}
 					}
 					
-					if(width2 != (uint)1)
+					if(width2 != 1)
 					{
-						width2 = width2/(uint)2;
+						width2 = width2/2;
 					}
-					if(height != (uint)1)
+					if(height != 1)
 					{
-						height = height/(uint)2;
+						height = height/2;
 					}
 				} // MIP level
 				
@@ -870,7 +870,7 @@ partial class Module
 
 		height = 0;
 		width = 0;
-		if(*(int*)((byte*)dds + 12) == (int)3 )
+		if(*(int*)((byte*)dds + 12) == 3 )
 		{
 			height = 4;
 		}
@@ -884,14 +884,14 @@ partial class Module
 			int w;
 			if(width != 1)
 			{
-				w = (int)16;
+				w = 16;
 			}
 			else
 			{
-				w = (int)8;
+				w = 8;
 			}
 			p = (uint)w;
-			srcPitch = (int) ((uint)(*(int*)((byte*)dds + 16) + 3 )/(uint)4 * p);
+			srcPitch = (int) ((uint)(*(int*)((byte*)dds + 16) + 3 )/4 * p);
 		}
 		else
 		{
@@ -906,7 +906,7 @@ partial class Module
 	    if ( g_FlagPack != 0 )
 	    {
 			// 'PACK'
-	        *(int*) header = (int)1346454347;
+	        *(int*) header = 1346454347;
 		}
 	    else
 	    {
@@ -941,13 +941,13 @@ partial class Module
 		
 		// texture dimension
 		sbyte ff;
-		if((uint)(*(int*)((byte*)dds + 24)) <= (uint)0)
+		if((uint)(*(int*)((byte*)dds + 24)) <= 0)
 		{
-			ff = (sbyte)2;
+			ff = 2;
 		}
 		else
 		{
-			ff = (sbyte)3;
+			ff = 3;
 		}
 		*((sbyte*) gtf_attrib + 14) = (sbyte) ff;
 
@@ -966,33 +966,33 @@ partial class Module
 		*(short*)((byte*)gtf_attrib + 20) = (short)(*(int*)((byte*)dds + 16));
 		*(short*)((byte*)gtf_attrib + 22) = (short)(*(int*)((byte*)dds + 20));
 		uint ff2;
-		if((uint)(*(int*)((byte*)dds + 24)) > (uint)0)
+		if((uint)(*(int*)((byte*)dds + 24)) > 0)
 		{
 			ff2 = (uint)(*(int*)((byte*)dds + 24));
 		}
 		else
 		{
-			ff2 = (uint)1;
+			ff2 = 1;
 		}
 		*(short*)((byte*)gtf_attrib + 24) = (short)ff2;
 	
 		*(int*)((byte*)gtf_attrib + 28) = (int) getPitch((byte)(*((byte*) gtf_attrib + 12) & 0x20), dds);
 		
-		*((sbyte*) gtf_attrib + 26) = (sbyte)0;
-		*((sbyte*) gtf_attrib + 27) = (sbyte)0;
-		*(int*)((byte*)gtf_attrib + 32) = (int)0;
+		*((sbyte*) gtf_attrib + 26) = 0;
+		*((sbyte*) gtf_attrib + 27) = 0;
+		*(int*)((byte*)gtf_attrib + 32) = 0;
 	}
 	
 	public static uint getTotalHeaderSize(int fileCount)
 	{
-		uint totalHeaderSize = (uint)0;
+		uint totalHeaderSize = 0;
 
-		totalHeaderSize += (uint)12;
+		totalHeaderSize += 12;
 		totalHeaderSize += (uint)(fileCount * 36);
 		
 		if(g_FlagPack == 0)
 		{
-			totalHeaderSize = roundUp( totalHeaderSize, (uint)128 ); 
+			totalHeaderSize = roundUp( totalHeaderSize, 128 ); 
 		}
 
 		return totalHeaderSize;
@@ -1000,7 +1000,7 @@ partial class Module
 	
 	public static uint getOffsetToTex(int fileCount, uint output_texturesize)
 	{
-		uint OffsetToTex = (uint)0;
+		uint OffsetToTex = 0;
 		
 		OffsetToTex = getTotalHeaderSize(fileCount);
 		
@@ -1016,11 +1016,11 @@ partial class Module
 	public static int getImageSizePacked(uint w, uint h, uint components, uint format)
 	{
 		int imageSize = 0;
-		if(format == (uint)0x83f1)
+		if(format == 0x83f1)
 		{
 			imageSize = (int)(((w + 3)/4) * ((h + 3)/4))*8;
 		}
-		else if((format > (uint)0x83f1)&&(format <= (uint)0x83f3))
+		else if((format > 0x83f1)&&(format <= 0x83f3))
 		{
 			imageSize = (int)(((w + 3)/4) * ((h + 3)/4))*16;
 		}
@@ -1034,11 +1034,11 @@ partial class Module
 	public static int getImageSize(uint w, uint h, uint components, uint format)
 	{
 		int imageSize = 0;
-		if(format == (uint)0x83f1)
+		if(format == 0x83f1)
 		{
 			imageSize = (int)(((w+3)/4)*((h+3)/4))*8;
 		}
-		else if((format > (uint)0x83f1)&&(format <= (uint)0x83f3))
+		else if((format > 0x83f1)&&(format <= 0x83f3))
 		{
 			imageSize = (int)(((w+3)/4)*((h+3)/4))*16;
 		}
@@ -1062,11 +1062,11 @@ partial class Module
 	public static uint _log2(uint n)
 	{
 		uint num = 1;
-		while(( n >> (int)num) > (uint)0)
+		while(( n >> (int)num) > 0)
 		{
-			num = num + (uint) 1;
+			num = num + 1;
 		}
-		return num - (uint) 1;
+		return num - 1;
 	}
 	
 	public static uint swizzleIndex(uint u,
@@ -1076,32 +1076,32 @@ partial class Module
 	                                uint log2height,
 	                                uint log2depth)
 	{
-		uint i = (uint) 0;
-		uint r = (uint) 0;
+		uint i = 0;
+		uint r = 0;
 		
 		// do swizzle
-		while(((log2width + log2height + log2depth) != (uint)0))
+		while(((log2width + log2height + log2depth) != 0))
 		{
-			if(log2width != (uint)0)
+			if(log2width != 0)
 			{
-				log2width = log2width - (uint)1;
-				r = r | (((u & (uint)1) << (int)i));
+				log2width = log2width - 1;
+				r = r | (((u & 1) << (int)i));
 				u =  u >> 1;
-				i = i + (uint)1;
+				i = i + 1;
 			}
-			if(log2height != (uint)0)
+			if(log2height != 0)
 			{
-				log2height = log2height - (uint)1;
-				r = r | (((v & (uint)1)<<(int)i));
+				log2height = log2height - 1;
+				r = r | (((v & 1)<<(int)i));
 				v = v >> 1;
-				i = i + (uint)1;
+				i = i + 1;
 			}
-			if(log2depth != (uint)0)
+			if(log2depth != 0)
 			{
-				log2depth = log2depth - (uint)1;
-				r = r | ((p &(uint)1)<<(int)i);
+				log2depth = log2depth - 1;
+				r = r | ((p &1)<<(int)i);
 				p = p >>1;
-				i = i + (uint)1;
+				i = i + 1;
 			}
 		}
 		return r;
@@ -1133,10 +1133,10 @@ partial class Module
 		src_offset      = 0;
 		
 		uint log2bpp;		// bitshift value for multiplying bytesPerPixel value.
-		if(bytesPerPixel == (uint)3)
+		if(bytesPerPixel == 3)
 		{
 
-			log2bpp = (uint)2;
+			log2bpp = 2;
 		}
 		else
 		{
@@ -1149,7 +1149,7 @@ partial class Module
 			{
 				for(x = 0; x < width; x++)
 				{
-					if(log2bpp >= (uint)3)
+					if(log2bpp >= 3)
 					{
 						dst_offset = swizzleIndex(v, x, z, log2height, log2width, log2depth) << (int) log2bpp;
 					}
@@ -1181,9 +1181,9 @@ partial class Module
 		int index;
 		int count = 0;
 
-		for(index = 0; index < (int)32; index++)
+		for(index = 0; index < 32; index++)
 		{
-			if(((uint)(bits >> index) & (uint)1) != (uint)0)
+			if(((uint)(bits >> index) & 1) != 0)
 			{
 				count = count + 1;
 			}
@@ -1196,14 +1196,14 @@ partial class Module
 	public static uint toPowOf2(uint x)
 	{
 		uint pow2;
-		if((x & (x - 1)) == (uint)0)
+		if((x & (x - 1)) == 0)
 		{
 			pow2 = x;
 		}
 		else
 		{
 			int log2x = 0;
-			while((x >> log2x) != (uint)0)
+			while((x >> log2x) != 0)
 			{
 				log2x = log2x + 1;
 			}

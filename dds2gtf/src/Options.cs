@@ -45,7 +45,7 @@ partial class Module
 		int i;
 		sbyte* arg;
 		sbyte* p;
-		uint option = (uint)0;
+		uint option = 0;
 
 		for(i = 1; i < argc; i++)
 		{
@@ -78,14 +78,14 @@ partial class Module
 						return -1;
 					}
 					break;
-				case 's': option = option | (uint)1;   break;
-				case 'e': option = option | (uint)2;   break;
-				case 'v': option = option | (uint)4;   break;
-				case 'd': option = option | (uint)8;   break;
-				case 'u': option = option | (uint)16;  break;
-				case 'p': option = option | (uint)32;  break;
-				case 'V': option = option | (uint)64;  break;
-				case 'f': option = option | (uint)256; break;
+				case 's': option = option | 1;   break;
+				case 'e': option = option | 2;   break;
+				case 'v': option = option | 4;   break;
+				case 'd': option = option | 8;   break;
+				case 'u': option = option | 16;  break;
+				case 'p': option = option | 32;  break;
+				case 'V': option = option | 64;  break;
+				case 'f': option = option | 256; break;
 				case 'a':
 					// pitch size, given as digits
 					if(i + 1 >= argc || **(argv + i + 1) == 0)
@@ -103,7 +103,7 @@ partial class Module
 						}
 					}
 					*(int*)((sbyte*)a + 262660) = atoi(*(argv + i));
-					option = option | (uint)128;
+					option = option | 128;
 					break;
 				default:
 					printUsage();
@@ -141,7 +141,7 @@ partial class Module
 		sbyte* mode = stackalloc sbyte[3];
 		mode[0] = (sbyte)'r';
 		mode[1] = (sbyte)'b';
-		mode[2] = (sbyte)0;
+		mode[2] = 0;
 
 		for(i = 0; i < *(int*)((sbyte*)a + 262664); i++)
 		{
@@ -172,7 +172,7 @@ partial class Module
 					dot = length;
 				}
 			}
-			if(dot + 5 > (uint)257)
+			if(dot + 5 > 257)
 			{
 				Console.WriteLine("dds2gtf: output file path too long");
 				return -1;
@@ -183,7 +183,7 @@ partial class Module
 			*(output + dot + 1) = (sbyte)'g';
 			*(output + dot + 2) = (sbyte)'t';
 			*(output + dot + 3) = (sbyte)'f';
-			*(output + dot + 4) = (sbyte)0;
+			*(output + dot + 4) = 0;
 		}
 		return 0;
 	}

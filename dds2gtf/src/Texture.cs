@@ -14,7 +14,7 @@ partial class Module
 		sbyte* mode = stackalloc sbyte[3];
 		mode[0] = (sbyte)'r';
 		mode[1] = (sbyte)'b';
-		mode[2] = (sbyte)0;
+		mode[2] = 0;
 
 		fp = fopen(path, mode);
 		if(fp == null)
@@ -25,14 +25,14 @@ partial class Module
 		fseek(fp, 0, 2);
 		size = ftell(fp);
 		fseek(fp, 0, 0);
-		data = (byte*)malloc((uint)size + (uint)1);
-		fread(data, (uint)1, (uint)size, fp);
+		data = (byte*)malloc((uint)size + 1);
+		fread(data, 1, (uint)size, fp);
 		fclose(fp);
 
 		memset(dds, 0, (uint)sizeof(CellUtilDDSTexture));
 
 		// "DDS " and a 124-byte header
-		if(size < 128 || *(uint*)data != (uint)0x20534444 || *(int*)(data + 4) != 124)
+		if(size < 128 || *(uint*)data != 0x20534444 || *(int*)(data + 4) != 124)
 		{
 			Console.WriteLine("{0}: not a DDS file", new string(path));
 			free(data);
@@ -50,13 +50,13 @@ partial class Module
 		*(int*)((byte*)dds + 20) = *(int*)(data + 12);		// height
 
 		// volume: DDSCAPS2_VOLUME with DDSD_DEPTH
-		if((caps2 & (uint)0x200000) != (uint)0 && (flags & (uint)0x800000) != (uint)0)
+		if((caps2 & 0x200000) != 0 && (flags & 0x800000) != 0)
 		{
 			*(int*)((byte*)dds + 24) = *(int*)(data + 24);
 		}
 
 		// mipmaps: DDSD_MIPMAPCOUNT
-		if((flags & (uint)0x20000) != (uint)0 && *(int*)(data + 28) > 0)
+		if((flags & 0x20000) != 0 && *(int*)(data + 28) > 0)
 		{
 			*(int*)((byte*)dds + 28) = *(int*)(data + 28);
 		}
@@ -66,7 +66,7 @@ partial class Module
 		}
 
 		// cube map: DDSCAPS2_CUBEMAP
-		if((caps2 & (uint)0x200) != (uint)0)
+		if((caps2 & 0x200) != 0)
 		{
 			*(int*)((byte*)dds + 32) = 6;
 		}
@@ -75,46 +75,46 @@ partial class Module
 			*(int*)((byte*)dds + 32) = 1;
 		}
 
-		memcpy((byte*)dds + 420, data + 76, (uint)32);
+		memcpy((byte*)dds + 420, data + 76, 32);
 
-		uint fmt = (uint)0;
-		uint bpp = (uint)0;
-		if((pfFlags & (uint)4) != (uint)0)
+		uint fmt = 0;
+		uint bpp = 0;
+		if((pfFlags & 4) != 0)
 		{
 			// DDPF_FOURCC
 			switch(fourCC)
 			{
-				case (uint)0x31545844: fmt = (uint)0x83f1; break;		// DXT1
-				case (uint)0x33545844: fmt = (uint)0x83f2; break;		// DXT3
-				case (uint)0x35545844: fmt = (uint)0x83f3; break;		// DXT5
-				case (uint)113:        fmt = (uint)113; bpp = (uint)8;  break;	// A16B16G16R16F
-				case (uint)116:        fmt = (uint)116; bpp = (uint)16; break;	// A32B32G32R32F
+				case 0x31545844: fmt = 0x83f1; break;		// DXT1
+				case 0x33545844: fmt = 0x83f2; break;		// DXT3
+				case 0x35545844: fmt = 0x83f3; break;		// DXT5
+				case 113:        fmt = 113; bpp = 8;  break;	// A16B16G16R16F
+				case 116:        fmt = 116; bpp = 16; break;	// A32B32G32R32F
 			}
 		}
-		else if((pfFlags & (uint)0x40) != (uint)0)
+		else if((pfFlags & 0x40) != 0)
 		{
 			// DDPF_RGB
-			if(bits == (uint)32)
+			if(bits == 32)
 			{
 				// A8R8G8B8 when DDPF_ALPHAPIXELS with an alpha mask, else X8R8G8B8
-				if((pfFlags & (uint)1) != (uint)0 && *(uint*)(data + 104) != (uint)0)
+				if((pfFlags & 1) != 0 && *(uint*)(data + 104) != 0)
 				{
-					fmt = (uint)0xC0FFEE;
+					fmt = 0xC0FFEE;
 				}
 				else
 				{
-					fmt = (uint)0xC0FFEF;
+					fmt = 0xC0FFEF;
 				}
-				bpp = (uint)4;
+				bpp = 4;
 			}
-			else if(bits == (uint)24)
+			else if(bits == 24)
 			{
-				fmt = (uint)0xC0FFF3;		// R8G8B8
-				bpp = (uint)3;
+				fmt = 0xC0FFF3;		// R8G8B8
+				bpp = 3;
 			}
 		}
 
-		if(fmt == (uint)0 || *(int*)((byte*)dds + 28) > 16)
+		if(fmt == 0 || *(int*)((byte*)dds + 28) > 16)
 		{
 			Console.WriteLine("{0}: unsupported DDS format", new string(path));
 			free(data);
@@ -124,7 +124,7 @@ partial class Module
 		*(int*)((byte*)dds + 12) = (int)bpp;
 
 		// image slots: faces one after another, each with its mipmaps; a volume level holds all its slices
-		uint offset = (uint)0;
+		uint offset = 0;
 		uint face;
 		int mip;
 		for(face = 0; face < (uint)(*(int*)((byte*)dds + 32)); face++)
@@ -132,23 +132,23 @@ partial class Module
 			uint width  = (uint)(*(int*)((byte*)dds + 16));
 			uint height = (uint)(*(int*)((byte*)dds + 20));
 			uint depth  = (uint)(*(int*)((byte*)dds + 24));
-			if(depth == (uint)0)
+			if(depth == 0)
 			{
-				depth = (uint)1;
+				depth = 1;
 			}
 			for(mip = 0; mip < *(int*)((byte*)dds + 28); mip++)
 			{
 				*(int*)((byte*)dds + 36 + (int)(face*64) + mip*4) = (int)offset;
 				offset += (uint)getImageSizePacked(width, height, bpp, fmt) * depth;
-				if(width != (uint)1)
+				if(width != 1)
 				{
 					width = width/2;
 				}
-				if(height != (uint)1)
+				if(height != 1)
 				{
 					height = height/2;
 				}
-				if(depth != (uint)1)
+				if(depth != 1)
 				{
 					depth = depth/2;
 				}
@@ -177,7 +177,7 @@ partial class Module
 			*(dst + i*4)     = *(src + i*3);
 			*(dst + i*4 + 1) = *(src + i*3 + 1);
 			*(dst + i*4 + 2) = *(src + i*3 + 2);
-			*(dst + i*4 + 3) = (byte)0;
+			*(dst + i*4 + 3) = 0;
 		}
 	}
 
@@ -209,11 +209,11 @@ partial class Module
 			uint blockSize;
 			if(s3tc == 1)
 			{
-				blockSize = (uint)8;
+				blockSize = 8;
 			}
 			else
 			{
-				blockSize = (uint)16;
+				blockSize = 16;
 			}
 			rowSize = ((width + 3)/4) * blockSize;
 			rows = ((height + 3)/4) * depth;
@@ -242,7 +242,7 @@ partial class Module
 
 		if((g_FlagSwizzle != 0) && (isSwizzlable(dds) != 0))
 		{
-			if(bpp == (uint)3)
+			if(bpp == 3)
 			{
 				byte* expanded = (byte*)malloc(width * height * depth * 4);
 				addDummyComponent(expanded, src, width * height * depth);
@@ -273,7 +273,7 @@ partial class Module
 		rows = height * depth;
 		for(y = 0; y < rows; y++)
 		{
-			if(bpp == (uint)3)
+			if(bpp == 3)
 			{
 				addDummyComponent(dstPtr + y*pitch, src + y*width*3, width);
 			}
@@ -291,7 +291,7 @@ partial class Module
 	                             CellUtilDDSTexture* dds,
 	                             uint dummy_components)
 	{
-		uint outputSize = (uint)0;
+		uint outputSize = 0;
 		uint width  = (uint)(*(int*)((byte*)dds + 16));
 		uint width2 = width;
 		uint height = (uint)(*(int*)((byte*)dds + 20));
@@ -303,15 +303,15 @@ partial class Module
 			// a level's slices lie one after another: the whole level at once, so that a swizzle interleaves the depth
 			int level = *(int*)((byte*)dds + 36 + mip_index*4);
 			outputSize += kv(dds, (byte*)level, width2, height, depth, width, dst, outputSize, dummy_components, 1);
-			if(width2 != (uint)1)
+			if(width2 != 1)
 			{
 				width2 = width2/2;
 			}
-			if(height != (uint)1)
+			if(height != 1)
 			{
 				height = height/2;
 			}
-			if(depth != (uint)1)
+			if(depth != 1)
 			{
 				depth = depth/2;
 			}
@@ -324,11 +324,11 @@ partial class Module
 	public static unsafe void swapFloatComponents(byte* p, uint bytes, uint fmt)
 	{
 		uint i;
-		if(fmt == (uint)113 || fmt == (uint)116)
+		if(fmt == 113 || fmt == 116)
 		{
 			swab((sbyte*)p, (sbyte*)p, (int)bytes);
 		}
-		if(fmt == (uint)116)
+		if(fmt == 116)
 		{
 			for(i = 0; i < bytes; i += 4)
 			{
@@ -346,7 +346,7 @@ partial class Module
 	// A, R, G, B in their own places give 0xAAE4.
 	public static unsafe uint lm(CellUtilDDSPixelFormat* pf)
 	{
-		uint remap = (uint)0;
+		uint remap = 0;
 		uint mask;
 		uint select;
 		uint mode;
@@ -370,13 +370,13 @@ partial class Module
 			{
 				// the byte of the mask's lowest bit
 				select = (uint)countBit((mask & ((uint)0 - mask)) - 1) / 8;
-				mode = (uint)2;
+				mode = 2;
 			}
 			else if(masks == 0)
 			{
 				// no masks (compressed or float): own place
 				select = (uint)channel;
-				mode = (uint)2;
+				mode = 2;
 			}
 			else
 			{
@@ -384,11 +384,11 @@ partial class Module
 				select = (uint)channel;
 				if(channel == 0)
 				{
-					mode = (uint)1;
+					mode = 1;
 				}
 				else
 				{
-					mode = (uint)0;
+					mode = 0;
 				}
 			}
 			remap = remap | (select << (channel*2)) | (mode << (8 + channel*2));
@@ -401,15 +401,15 @@ partial class Module
 		byte gcm;
 		switch(format)
 		{
-			case (uint)0x83f1:   gcm = (byte)0x86; break;	// COMPRESSED_DXT1
-			case (uint)0x83f2:   gcm = (byte)0x87; break;	// COMPRESSED_DXT23
-			case (uint)0x83f3:   gcm = (byte)0x88; break;	// COMPRESSED_DXT45
-			case (uint)0xC0FFEE: gcm = (byte)0x85; break;	// A8R8G8B8
-			case (uint)0xC0FFEF:
-			case (uint)0xC0FFF3: gcm = (byte)0x9E; break;	// D8R8G8B8
-			case (uint)113:      gcm = (byte)0x9A; break;	// W16_Z16_Y16_X16_FLOAT
-			case (uint)116:      gcm = (byte)0x9B; break;	// W32_Z32_Y32_X32_FLOAT
-			default:             gcm = (byte)0;    break;
+			case 0x83f1:   gcm = 0x86; break;	// COMPRESSED_DXT1
+			case 0x83f2:   gcm = 0x87; break;	// COMPRESSED_DXT23
+			case 0x83f3:   gcm = 0x88; break;	// COMPRESSED_DXT45
+			case 0xC0FFEE: gcm = 0x85; break;	// A8R8G8B8
+			case 0xC0FFEF:
+			case 0xC0FFF3: gcm = 0x9E; break;	// D8R8G8B8
+			case 113:      gcm = 0x9A; break;	// W16_Z16_Y16_X16_FLOAT
+			case 116:      gcm = 0x9B; break;	// W32_Z32_Y32_X32_FLOAT
+			default:       gcm = 0;    break;
 		}
 		return gcm;
 	}
@@ -423,7 +423,7 @@ partial class Module
 
 		if(linear == 0)
 		{
-			return (uint)0;
+			return 0;
 		}
 
 		if(g_FlagAlignPitch != 0)
@@ -432,11 +432,11 @@ partial class Module
 		}
 		else if(s3tc == 1)
 		{
-			pitch = ((width + 3)/4) * (uint)8;
+			pitch = ((width + 3)/4) * 8;
 		}
 		else if(s3tc != 0)
 		{
-			pitch = ((width + 3)/4) * (uint)16;
+			pitch = ((width + 3)/4) * 16;
 		}
 		else
 		{
@@ -445,7 +445,7 @@ partial class Module
 
 		if(g_FlagForcePitch64 != 0)
 		{
-			pitch = roundUp(pitch, (uint)64);
+			pitch = roundUp(pitch, 64);
 		}
 		return pitch;
 	}
@@ -464,7 +464,7 @@ partial class Module
 		}
 		else if(g_FlagForcePitch64 != 0)
 		{
-			g_AlignPitchSize = getPitch((byte)1, dds);
+			g_AlignPitchSize = getPitch(1, dds);
 			g_FlagAlignPitch = 1;
 		}
 	}
@@ -473,9 +473,9 @@ partial class Module
 	public static unsafe uint dummyComponents(CellUtilDDSTexture* dds)
 	{
 		uint bpp = (uint)(*(int*)((byte*)dds + 12));
-		if(bpp == (uint)3)
+		if(bpp == 3)
 		{
-			bpp = (uint)4;
+			bpp = 4;
 		}
 		return bpp;
 	}
@@ -494,14 +494,14 @@ partial class Module
 		int loaded;
 		int ret = 0;
 		uint size;
-		uint textureSize = (uint)0;
+		uint textureSize = 0;
 		uint headerSize;
 		byte* image = null;
 		_iobuf* fp;
 		sbyte* mode = stackalloc sbyte[3];
 		mode[0] = (sbyte)'w';
 		mode[1] = (sbyte)'b';
-		mode[2] = (sbyte)0;
+		mode[2] = 0;
 
 		setConvertOption(option);
 
@@ -547,7 +547,7 @@ partial class Module
 			// each texture starts on a 128-byte boundary, unless packed
 			if(g_FlagPack == 0)
 			{
-				textureSize += alignSize(size, (uint)128);
+				textureSize += alignSize(size, 128);
 			}
 			else
 			{
@@ -557,7 +557,7 @@ partial class Module
 
 		if(ret == 0)
 		{
-			setupFileHeader(&header, (uint)0x02020000, textureSize, (uint)numberOfTextures);
+			setupFileHeader(&header, 0x02020000, textureSize, (uint)numberOfTextures);
 
 			image = (byte*)malloc(headerSize + textureSize);
 			memset(image, 0, headerSize + textureSize);
@@ -567,7 +567,7 @@ partial class Module
 				convertTexture(image + *(int*)((byte*)(attrib + i) + 4), dds + i, dummyComponents(dds + i));
 			}
 
-			memcpy(image, &header, (uint)12);
+			memcpy(image, &header, 12);
 			memcpy(image + 12, attrib, (uint)(numberOfTextures * sizeof(CellGtfTextureAttribute)));
 			headerAttribEndianSwap((CellGtfFileHeader*)image, (CellGtfTextureAttribute*)(image + 12));
 			if(g_DebugDump != 0)
@@ -595,7 +595,7 @@ partial class Module
 			}
 			else
 			{
-				fwrite(image, (uint)1, headerSize + textureSize, fp);
+				fwrite(image, 1, headerSize + textureSize, fp);
 				fclose(fp);
 			}
 			free(image);
