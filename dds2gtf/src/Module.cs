@@ -100,41 +100,41 @@ partial class Module
 
 	// file option parsing -------------------------------------------------------------
 
-	public static unsafe GTFConverter* initConverter(GTFConverter* a)
+	public static unsafe GTFConverter* initConverter(GTFConverter* converter)
 	{
-		*(sbyte*)a = 0;
-		*((sbyte*)a + 255) = 0;                  // output file path
-		*(int*)((sbyte*)a + 262664) = 0;           // number of textures
-		*(int*)((sbyte*)a + 512) = 0;              // convert option
-		*(int*)((sbyte*)a + 262660) = 0;           // pitch size
+		*(sbyte*)converter = 0;
+		*((sbyte*)converter + 255) = 0;            // output file path
+		*(int*)((sbyte*)converter + 262664) = 0;   // number of textures
+		*(int*)((sbyte*)converter + 512) = 0;      // convert option
+		*(int*)((sbyte*)converter + 262660) = 0;   // pitch size
 
-		return a;
+		return converter;
 	}
 
 	// parse */*.dds command line -------------------------------------------------
-	public static unsafe GTFConverter* initConverter(GTFConverter* a,
+	public static unsafe GTFConverter* initConverter(GTFConverter* converter,
 	                                                 int argc,
 	                                                 sbyte** argv)
 	{
-		*(sbyte*)a = 0;
-		*((sbyte*)a + 255) = 0;                  // output file path
-		*(int*)((sbyte*)a + 262664) = 0;           // number of textures
-		*(int*)((sbyte*)a + 512) = 0;              // convert option
+		*(sbyte*)converter = 0;
+		*((sbyte*)converter + 255) = 0;            // output file path
+		*(int*)((sbyte*)converter + 262664) = 0;   // number of textures
+		*(int*)((sbyte*)converter + 512) = 0;      // convert option
 
-		if(kj(a, argc, argv) < 0)
+		if(kj(converter, argc, argv) < 0)
 		{
 			// abort with invalid param
-			ks(a);
+			ks(converter);
 			exit(1);
 		}
 
-		return a;
+		return converter;
 	}
 	
-	public static int isDigit(sbyte a)
+	public static int isDigit(sbyte c)
 	{
 		int value;
-		if((a >= '0') && (a <= '9'))
+		if((c >= '0') && (c <= '9'))
 		{
 			value = 1;
 		}
@@ -147,7 +147,7 @@ partial class Module
 	
 	
 	// output file path sets here: < 0 when it is longer than its field (to +511)
-	public static unsafe int setOutputFilePath(GTFConverter* a,
+	public static unsafe int setOutputFilePath(GTFConverter* converter,
 	                                           sbyte* path)
 	{
 		sbyte* p = path;
@@ -159,7 +159,7 @@ partial class Module
 			return -1;
 		}
 
-		sbyte* o = (sbyte*) (((sbyte*) a + 255) - (long)path);
+		sbyte* o = (sbyte*) (((sbyte*) converter + 255) - (long)path);
 		do
 		{
 			c = *p;
@@ -173,7 +173,7 @@ partial class Module
 	#endregion
 	
 	#region Convert Texture
-	public static unsafe uint power(GTFConverter* a, uint x, uint p)
+	public static unsafe uint power(GTFConverter* converter, uint x, uint p)
 	{
 		uint n = 1;
 		if( 0 < p )
@@ -188,29 +188,29 @@ partial class Module
 		return n;
 	}
 
-	public static unsafe void convert(GTFConverter* a)
+	public static unsafe void convert(GTFConverter* converter)
 	{
-		if(kp(a) < 0)
+		if(kp(converter) < 0)
 		{
 			// abort with error
-			ks(a);
+			ks(converter);
 			return;
 		}
 
 		// custom pitch size
-		if(((uint)(*(int*)((sbyte*)a + 512)) & 128) != 0)
+		if(((uint)(*(int*)((sbyte*)converter + 512)) & 128) != 0)
 		{
-			uint pitch_size = (uint)(*(int*)((sbyte*)a + 262660));
+			uint pitch_size = (uint)(*(int*)((sbyte*)converter + 262660));
 			if(pitch_size > 0)
 			{
 				dds2gtf_set_pitch_size(pitch_size);
 			}
 		}
 
-		dds2gtf_output_to_file((sbyte**)((sbyte*)a + 516 /* ddsFilePtr */),
-		                       *(int*)((sbyte*)a + 262664) /* numberOfTextures */,
-		                       (sbyte*) a + 255 /* output file path */,
-		                       (uint)(*(int*)((sbyte*)a + 512)) /* convert option */);
+		dds2gtf_output_to_file((sbyte**)((sbyte*)converter + 516 /* ddsFilePtr */),
+		                       *(int*)((sbyte*)converter + 262664) /* numberOfTextures */,
+		                       (sbyte*) converter + 255 /* output file path */,
+		                       (uint)(*(int*)((sbyte*)converter + 512)) /* convert option */);
 		
 
 	}
@@ -226,7 +226,7 @@ partial class Module
 	{
 		uint outputSize = 0;
 		int mip_index;
-		byte* dstPtr;
+		byte* image;
 		uint width = (uint)(*(int*)((byte*)dds + 16));
 		
 		uint faces;			
@@ -237,8 +237,8 @@ partial class Module
 			// mip maps
 			for (mip_index = 0 ; (uint)mip_index < (uint)(*(int*)((byte*)dds + 28)); mip_index++)
 			{
-				dstPtr = (byte*)(*(int*)((byte*)dds + 36 + (int) (faces*64) + (int) (mip_index*4)));
-				outputSize += kv(dds, dstPtr, width2, height, 1, width, dst, outputSize, dummy_components, 1);
+				image = (byte*)(*(int*)((byte*)dds + 36 + (int) (faces*64) + mip_index*4));
+				outputSize += kv(dds, image, width2, height, 1, width, dst, outputSize, dummy_components, 1);
 				if(width2 != 1)
 				{
 					width2 = width2/2;
@@ -636,7 +636,7 @@ partial class Module
 	                                               uint dummy_component)
 	{
 		uint outputSize = 0;
-		uint muliple_of_128;
+		uint rowSize;
 		
 		uint width = (uint)(*(int*)((byte*)dds + 16));
 		uint depth;
@@ -705,8 +705,8 @@ partial class Module
 						n = 8;
 					}
 					
-					muliple_of_128 = ((roundUp( width, 4 ) + 3) / 4) * (uint)n;
-					outputSize = roundUp( outputSize, muliple_of_128 );
+					rowSize = ((roundUp( width, 4 ) + 3) / 4) * (uint)n;
+					outputSize = roundUp( outputSize, rowSize );
 				}
 				else if((g_FlagSwizzle != 0) &&
 						  (isSwizzlable( dds ) != 0))
@@ -862,40 +862,38 @@ partial class Module
 
 	public unsafe static int testPitch(CellUtilDDSTexture* dds)
 	{
-		int width, height;
+		int s3tc, bpp;
 		int srcPitch = 0;
-		uint p;
 		
 		int tgtPitch = (int)g_AlignPitchSize;
 
-		height = 0;
-		width = 0;
+		bpp = 0;
+		s3tc = 0;
 		if(*(int*)((byte*)dds + 12) == 3 )
 		{
-			height = 4;
+			bpp = 4;
 		}
 		else
 		{
-			height = *(int*)((byte*)dds + 12);
+			bpp = *(int*)((byte*)dds + 12);
 		}
-		width = isS3TC( dds );
-		if(width > 0)
+		s3tc = isS3TC( dds );
+		if(s3tc > 0)
 		{
-			int w;
-			if(width != 1)
+			int blockSize;
+			if(s3tc != 1)
 			{
-				w = 16;
+				blockSize = 16;
 			}
 			else
 			{
-				w = 8;
+				blockSize = 8;
 			}
-			p = (uint)w;
-			srcPitch = (int) ((uint)(*(int*)((byte*)dds + 16) + 3 )/4 * p);
+			srcPitch = (int) ((uint)(*(int*)((byte*)dds + 16) + 3 )/4 * (uint)blockSize);
 		}
 		else
 		{
-			srcPitch = *(int*)((byte*)dds + 16) * height;
+			srcPitch = *(int*)((byte*)dds + 16) * bpp;
 		}
 		
 		return srcPitch - tgtPitch;
@@ -940,16 +938,16 @@ partial class Module
 		*((sbyte*) gtf_attrib + 13) = (sbyte) (*(int*)((byte*)dds + 28));
 		
 		// texture dimension
-		sbyte ff;
+		sbyte dimension;
 		if((uint)(*(int*)((byte*)dds + 24)) <= 0)
 		{
-			ff = 2;
+			dimension = 2;
 		}
 		else
 		{
-			ff = 3;
+			dimension = 3;
 		}
-		*((sbyte*) gtf_attrib + 14) = (sbyte) ff;
+		*((sbyte*) gtf_attrib + 14) = dimension;
 
 		// cube map
 		if ( *(int*)((byte*)dds + 32) == 6 )
@@ -965,16 +963,16 @@ partial class Module
 	
 		*(short*)((byte*)gtf_attrib + 20) = (short)(*(int*)((byte*)dds + 16));
 		*(short*)((byte*)gtf_attrib + 22) = (short)(*(int*)((byte*)dds + 20));
-		uint ff2;
+		uint depth;
 		if((uint)(*(int*)((byte*)dds + 24)) > 0)
 		{
-			ff2 = (uint)(*(int*)((byte*)dds + 24));
+			depth = (uint)(*(int*)((byte*)dds + 24));
 		}
 		else
 		{
-			ff2 = 1;
+			depth = 1;
 		}
-		*(short*)((byte*)gtf_attrib + 24) = (short)ff2;
+		*(short*)((byte*)gtf_attrib + 24) = (short)depth;
 	
 		*(int*)((byte*)gtf_attrib + 28) = (int) getPitch((byte)(*((byte*) gtf_attrib + 12) & 0x20), dds);
 		

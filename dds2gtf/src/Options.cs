@@ -40,7 +40,7 @@ partial class Module
 	}
 
 	// parse the command line into the converter: < 0 on an unknown switch, no input or an output path too long
-	public static unsafe int kj(GTFConverter* a, int argc, sbyte** argv)
+	public static unsafe int kj(GTFConverter* converter, int argc, sbyte** argv)
 	{
 		int i;
 		sbyte* arg;
@@ -53,8 +53,8 @@ partial class Module
 			if(*arg != '-')
 			{
 				// input file into the table
-				*((sbyte**)((sbyte*)a + 516) + *(int*)((sbyte*)a + 262664)) = strdup(arg);
-				*(int*)((sbyte*)a + 262664) = *(int*)((sbyte*)a + 262664) + 1;
+				*((sbyte**)((sbyte*)converter + 516) + *(int*)((sbyte*)converter + 262664)) = strdup(arg);
+				*(int*)((sbyte*)converter + 262664) = *(int*)((sbyte*)converter + 262664) + 1;
 				continue;
 			}
 
@@ -73,7 +73,7 @@ partial class Module
 						return -1;
 					}
 					i++;
-					if(setOutputFilePath(a, *(argv + i)) < 0)
+					if(setOutputFilePath(converter, *(argv + i)) < 0)
 					{
 						return -1;
 					}
@@ -102,7 +102,7 @@ partial class Module
 							return -1;
 						}
 					}
-					*(int*)((sbyte*)a + 262660) = atoi(*(argv + i));
+					*(int*)((sbyte*)converter + 262660) = atoi(*(argv + i));
 					option = option | 128;
 					break;
 				default:
@@ -111,9 +111,9 @@ partial class Module
 			}
 		}
 
-		*(int*)((sbyte*)a + 512) = (int)option;
+		*(int*)((sbyte*)converter + 512) = (int)option;
 
-		if(*(int*)((sbyte*)a + 262664) == 0)
+		if(*(int*)((sbyte*)converter + 262664) == 0)
 		{
 			printUsage();
 			return -1;
@@ -122,28 +122,28 @@ partial class Module
 	}
 
 	// release the input file names that kj took
-	public static unsafe void ks(GTFConverter* a)
+	public static unsafe void ks(GTFConverter* converter)
 	{
 		int i;
-		for(i = 0; i < *(int*)((sbyte*)a + 262664); i++)
+		for(i = 0; i < *(int*)((sbyte*)converter + 262664); i++)
 		{
-			free(*((sbyte**)((sbyte*)a + 516) + i));
+			free(*((sbyte**)((sbyte*)converter + 516) + i));
 		}
-		*(int*)((sbyte*)a + 262664) = 0;
+		*(int*)((sbyte*)converter + 262664) = 0;
 	}
 
 	// check the inputs and settle the output path before converting: < 0 with a message
-	public static unsafe int kp(GTFConverter* a)
+	public static unsafe int kp(GTFConverter* converter)
 	{
 		int i;
 		_iobuf* fp;
-		sbyte** table = (sbyte**)((sbyte*)a + 516);
+		sbyte** table = (sbyte**)((sbyte*)converter + 516);
 		sbyte* mode = stackalloc sbyte[3];
 		mode[0] = (sbyte)'r';
 		mode[1] = (sbyte)'b';
 		mode[2] = 0;
 
-		for(i = 0; i < *(int*)((sbyte*)a + 262664); i++)
+		for(i = 0; i < *(int*)((sbyte*)converter + 262664); i++)
 		{
 			fp = fopen(*(table + i), mode);
 			if(fp == null)
@@ -154,7 +154,7 @@ partial class Module
 			fclose(fp);
 		}
 
-		if(*((sbyte*)a + 255) == 0)
+		if(*((sbyte*)converter + 255) == 0)
 		{
 			// the first input with its extension changed to .gtf
 			sbyte* input = *table;
@@ -177,7 +177,7 @@ partial class Module
 				Console.WriteLine("dds2gtf: output file path too long");
 				return -1;
 			}
-			sbyte* output = (sbyte*)a + 255;
+			sbyte* output = (sbyte*)converter + 255;
 			memcpy(output, input, dot);
 			*(output + dot) = (sbyte)'.';
 			*(output + dot + 1) = (sbyte)'g';
@@ -204,9 +204,9 @@ partial class Module
 			*(argv + i) = (sbyte*)Marshal.StringToHGlobalAnsi(args[i - 1].Replace('\\', System.IO.Path.DirectorySeparatorChar));
 		}
 
-		GTFConverter* a = (GTFConverter*)malloc((uint)sizeof(GTFConverter));
-		initConverter(a);
-		initConverter(a, argc, argv);
-		convert(a);
+		GTFConverter* converter = (GTFConverter*)malloc((uint)sizeof(GTFConverter));
+		initConverter(converter);
+		initConverter(converter, argc, argv);
+		convert(converter);
 	}
 }
