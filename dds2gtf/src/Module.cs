@@ -163,7 +163,7 @@ partial class Module
 		do
 		{
 			c = *p;
-			*((sbyte*) o + (long) p) = c;
+			*(o + (long) p) = c;
 			p++;
 		}
 		while(c!=0);
@@ -398,14 +398,14 @@ partial class Module
 	public unsafe static void swapEndianHeader( CellGtfFileHeader *gtf_header )
 
 	{
-		swab( (sbyte*)((sbyte *) gtf_header + 0), (sbyte*) ((sbyte*) gtf_header + 0), 4 );
+		swab( (sbyte*) gtf_header, (sbyte*) gtf_header, 4 );
 
-		swap( (uint*)((sbyte*) gtf_header + 0) );
-		swab( (sbyte*)((sbyte *) gtf_header + 4), (sbyte*) ((sbyte*) gtf_header + 4), 4 );
+		swap( (uint*) gtf_header );
+		swab( (sbyte*) gtf_header + 4, (sbyte*) gtf_header + 4, 4 );
 
 		swap( (uint*)((sbyte*) gtf_header + 4) );
 
-		swab( (sbyte*)((sbyte *) gtf_header + 8), (sbyte*) ((sbyte*) gtf_header + 8), 4 );
+		swab( (sbyte*) gtf_header + 8, (sbyte*) gtf_header + 8, 4 );
 
 		swap( (uint*)((sbyte*) gtf_header + 8) );
 
@@ -417,33 +417,33 @@ partial class Module
 
 		swap( (uint*) gtf_attrib);
 
-		swab( (sbyte*)( (sbyte*) gtf_attrib + 4 ), (sbyte*) ( (sbyte*) gtf_attrib + 4 ), 4 );
+		swab( (sbyte*) gtf_attrib + 4, (sbyte*) gtf_attrib + 4, 4 );
 
 		swap( (uint*) ( (sbyte*) gtf_attrib + 4 ) );
 
-		swab( (sbyte*)( (sbyte*) gtf_attrib + 8 ), (sbyte*) ( (sbyte*) gtf_attrib + 8 ), 4 );
+		swab( (sbyte*) gtf_attrib + 8, (sbyte*) gtf_attrib + 8, 4 );
 
 		swap( (uint*) ( (sbyte*) gtf_attrib + 8 ) );
-		swab( (sbyte*)( (sbyte*) gtf_attrib + 12 ), (sbyte*) ( (sbyte*) gtf_attrib + 12 ), 1 );
+		swab( (sbyte*) gtf_attrib + 12, (sbyte*) gtf_attrib + 12, 1 );
 
-		swab( (sbyte*)( (sbyte*) gtf_attrib + 13 ), (sbyte*) ( (sbyte*) gtf_attrib + 13 ), 1 );
-		swab( (sbyte*)( (sbyte*) gtf_attrib + 14 ), (sbyte*) ( (sbyte*) gtf_attrib + 14 ), 1 );
-		swab( (sbyte*)( (sbyte*) gtf_attrib + 15 ), (sbyte*) ( (sbyte*) gtf_attrib + 15 ), 1 );
+		swab( (sbyte*) gtf_attrib + 13, (sbyte*) gtf_attrib + 13, 1 );
+		swab( (sbyte*) gtf_attrib + 14, (sbyte*) gtf_attrib + 14, 1 );
+		swab( (sbyte*) gtf_attrib + 15, (sbyte*) gtf_attrib + 15, 1 );
 
-		swab( (sbyte*)( (sbyte*) gtf_attrib + 16 ), (sbyte*) ( (sbyte*) gtf_attrib + 16 ), 4 );
+		swab( (sbyte*) gtf_attrib + 16, (sbyte*) gtf_attrib + 16, 4 );
 
 		swap( (uint*) ( (sbyte*) gtf_attrib + 16 ) );
-		swab( (sbyte*)( (sbyte*) gtf_attrib + 20 ), (sbyte*) ( (sbyte*) gtf_attrib + 20 ), 2 );
+		swab( (sbyte*) gtf_attrib + 20, (sbyte*) gtf_attrib + 20, 2 );
 
-		swab( (sbyte*)( (sbyte*) gtf_attrib + 22 ), (sbyte*) ( (sbyte*) gtf_attrib + 22 ), 2 );
+		swab( (sbyte*) gtf_attrib + 22, (sbyte*) gtf_attrib + 22, 2 );
 
-		swab( (sbyte*)( (sbyte*) gtf_attrib + 24 ), (sbyte*) ( (sbyte*) gtf_attrib + 24 ), 2 );
+		swab( (sbyte*) gtf_attrib + 24, (sbyte*) gtf_attrib + 24, 2 );
 
-		swab( (sbyte*)( (sbyte*) gtf_attrib + 28 ), (sbyte*) ( (sbyte*) gtf_attrib + 28 ), 4 );
+		swab( (sbyte*) gtf_attrib + 28, (sbyte*) gtf_attrib + 28, 4 );
 
 		swap( (uint*) ( (sbyte*) gtf_attrib + 28 ) );
-		swab( (sbyte*)( (sbyte*) gtf_attrib + 26 ), (sbyte*) ( (sbyte*) gtf_attrib + 26 ), 1 );
-		swab( (sbyte*)( (sbyte*) gtf_attrib + 32 ), (sbyte*) ( (sbyte*) gtf_attrib + 32 ), 4 );
+		swab( (sbyte*) gtf_attrib + 26, (sbyte*) gtf_attrib + 26, 1 );
+		swab( (sbyte*) gtf_attrib + 32, (sbyte*) gtf_attrib + 32, 4 );
 
 		swap( (uint*) ( (sbyte*) gtf_attrib + 32 ) );
 
@@ -455,13 +455,13 @@ partial class Module
 		int fileCount = *(int*)((sbyte*)gtf_header + 8);
 	
 		/* Endian Swap GTF header. */
-		swapEndianHeader( ( CellGtfFileHeader * )gtf_header );
+		swapEndianHeader( gtf_header );
 		
 
 		/* Endian Swap GTF Texture Attributes.  */
 		for ( i = 0; i < fileCount; i++ )
 		{
-			swapEndianAttribute( ( CellGtfTextureAttribute * )( (sbyte *)gtf_attrib + i*0x24 ) );
+			swapEndianAttribute( gtf_attrib + i );
 		}
 	}		
 	#endregion
@@ -797,7 +797,7 @@ partial class Module
 							{
 								// we need pitch instead of width
 								// use that
-								outputSize += (uint)g_AlignPitchSize*height;
+								outputSize += g_AlignPitchSize*height;
 							}
 							else
 							{
@@ -981,12 +981,12 @@ partial class Module
 		*(int*)((byte*)gtf_attrib + 32) = 0;
 	}
 	
-	public static uint getTotalHeaderSize(int fileCount)
+	public unsafe static uint getTotalHeaderSize(int fileCount)
 	{
 		uint totalHeaderSize = 0;
 
-		totalHeaderSize += 12;
-		totalHeaderSize += (uint)(fileCount * 36);
+		totalHeaderSize += (uint)sizeof(CellGtfFileHeader);
+		totalHeaderSize += (uint)(fileCount * sizeof(CellGtfTextureAttribute));
 		
 		if(g_FlagPack == 0)
 		{
@@ -1181,7 +1181,7 @@ partial class Module
 
 		for(index = 0; index < 32; index++)
 		{
-			if(((uint)(bits >> index) & 1) != 0)
+			if(((bits >> index) & 1) != 0)
 			{
 				count = count + 1;
 			}
@@ -1205,7 +1205,7 @@ partial class Module
 			{
 				log2x = log2x + 1;
 			}
-			pow2 = (uint)1 << (int) log2x;
+			pow2 = (uint)1 << log2x;
 		}
 		return pow2;
 	}

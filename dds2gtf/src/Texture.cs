@@ -567,13 +567,13 @@ partial class Module
 				convertTexture(image + *(int*)((byte*)(attrib + i) + 4), dds + i, dummyComponents(dds + i));
 			}
 
-			memcpy(image, &header, 12);
-			memcpy(image + 12, attrib, (uint)(numberOfTextures * sizeof(CellGtfTextureAttribute)));
-			headerAttribEndianSwap((CellGtfFileHeader*)image, (CellGtfTextureAttribute*)(image + 12));
+			memcpy(image, &header, (uint)sizeof(CellGtfFileHeader));
+			memcpy(image + sizeof(CellGtfFileHeader), attrib, (uint)(numberOfTextures * sizeof(CellGtfTextureAttribute)));
+			headerAttribEndianSwap((CellGtfFileHeader*)image, (CellGtfTextureAttribute*)(image + sizeof(CellGtfFileHeader)));
 			if(g_DebugDump != 0)
 			{
 				// the header as it is written: file header and attributes, 16 bytes to a line
-				int dumpSize = 12 + numberOfTextures * sizeof(CellGtfTextureAttribute);
+				int dumpSize = sizeof(CellGtfFileHeader) + numberOfTextures * sizeof(CellGtfTextureAttribute);
 				for(i = 0; i < dumpSize; i++)
 				{
 					if(i % 16 == 15 || i == dumpSize - 1)
